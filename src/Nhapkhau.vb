@@ -68,7 +68,7 @@ Friend Class Nhapkhau
                         ' Each value is cut to its column width (unit 2, ID 8, surname 50, given
                         ' name 10, class 5) and single quotes are doubled so the text stays inside
                         ' its literal, e.g. O'Hara becomes O''Hara.
-                        cnTemp2 = " values ('" & Replace(Left(rds.Fields(truong3).Value, 2), "'", "''") & "','" & Replace(Left(rds.Fields(truong4).Value, 8), "'", "''") & "','" & Replace(Left(rds.Fields(truong1).Value, 50), "'", "''") & "','" & Replace(Left(rds.Fields(truong2).Value, 10), "'", "''") & "', '" & Replace(Left(rds.Fields(truong6).Value, 5), "'", "''") & "'"
+                        cnTemp2 = " values ('" & Replace(Strings.Left(rds.Fields(truong3).Value, 2), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong4).Value, 8), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong1).Value, 50), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong2).Value, 10), "'", "''") & "', '" & Replace(Strings.Left(rds.Fields(truong6).Value, 5), "'", "''") & "'"
                         If truong7 <> "" Then
                             Dim vType As Integer
                             vType = VarType(rds.Fields(truong7).Value)
@@ -89,7 +89,7 @@ Friend Class Nhapkhau
                             vType = VarType(rds.Fields(truong8).Value)
                             If vType = vbString Then
                                 cnTemp = cnTemp & ", noisinh"
-                                cnTemp2 = cnTemp2 & ",'" & Replace(Left(rds.Fields(truong8).Value, 50), "'", "''") & "'"
+                                cnTemp2 = cnTemp2 & ",'" & Replace(Strings.Left(rds.Fields(truong8).Value, 50), "'", "''") & "'"
                             End If
                         End If
                         sSQL = cnTemp & ") " & cnTemp2 & ")"
@@ -144,7 +144,7 @@ Friend Class Nhapkhau
 			rds = cnn.OpenSchema(ADODB.SchemaEnum.adSchemaTables)
             While Not rds.EOF
                 ' Access system tables start with MSys and are left out.
-                If UCase(Left(rds.Fields("table_name").Value, 4)) <> "MSYS" Then
+                If UCase(Strings.Left(rds.Fields("table_name").Value, 4)) <> "MSYS" Then
                     List1.Items.Add(rds.Fields("table_name").Value)
                 End If
                 rds.MoveNext()
