@@ -71,10 +71,18 @@ Namespace CrystalDecisions.Windows.Forms
         Private ReadOnly heading As New Label With {.Dock = DockStyle.Top, .AutoSize = True, .Name = "heading"}
         Private ReadOnly grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .Name = "grid"}
         Private report As CrystalReports.Engine.ReportDocument
+        Private loaded As Boolean
 
         Public Sub New()
             Controls.Add(grid)
             Controls.Add(heading)
+        End Sub
+
+        ' Mono makes the control twice while its form is shown; the report loads once.
+        Protected Overrides Sub OnLoad(ByVal e As EventArgs)
+            If loaded Then Return
+            loaded = True
+            MyBase.OnLoad(e)
         End Sub
 
         Public Property ReportSource() As Object
