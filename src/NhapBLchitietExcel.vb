@@ -5,7 +5,7 @@ Imports Microsoft.Office.Interop
 Imports System.Diagnostics
 Public Class NhapBLchitietExcel
     Inherits System.Windows.Forms.Form
-    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim folder As String
         folder = My.Application.Info.DirectoryPath & "\lib"
         FolderBrowserDialog1.SelectedPath = Text1.Text
@@ -35,7 +35,7 @@ Public Class NhapBLchitietExcel
             Me.Close()
         End If
     End Sub
-    Private Sub Command1_ClickOLd(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command1_ClickOLd(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
         Dim iCountASFile As Integer
         iCountASFile = 0
         FolderBrowserDialog1.SelectedPath = Text1.Text

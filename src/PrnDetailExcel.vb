@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Partial Public Class PrnDetailExcel
     Inherits System.Windows.Forms.Form
-    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+    Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click, Button1.Click
         Dim mamon As String
         Dim sqllist As String
         ' List2 is hidden and holds the subject code at the same index as the name in List1, kept
@@ -116,7 +116,7 @@ Partial Public Class PrnDetailExcel
 		List2.SelectedIndex = List1.SelectedIndex
 	End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim mamon, path, arg, fpath As String
         mamon = Trim(List2.Text)
         path = My.Application.Info.DirectoryPath

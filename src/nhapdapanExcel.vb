@@ -7,7 +7,7 @@ Imports ADODB
 Friend Class nhapdapanExcel
 	Inherits System.Windows.Forms.Form
 	
-	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
+	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
         Dim appdir, libdir As String
         appdir = My.Application.Info.DirectoryPath
         libdir = appdir & "\lib"
@@ -46,7 +46,7 @@ Friend Class nhapdapanExcel
         End If
 		
 	End Sub
-    Private Sub Command1_Click__NotUsed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+    Private Sub Command1_Click__NotUsed(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
         Dim err As Integer = 0
         FolderBrowserDialog1.SelectedPath = Text1.Text
         If (FolderBrowserDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then

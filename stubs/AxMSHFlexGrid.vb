@@ -80,6 +80,8 @@ Namespace AxMSHierarchicalFlexGridLib
                 Do While mGrid.Rows.Count > value
                     mGrid.Rows.RemoveAt(mGrid.Rows.Count - 1)
                 Loop
+                ' The current row stays inside the grid, as the grid's own does when rows go.
+                mRow = Math.Min(mRow, value - 1)
                 mBusy = False
             End Set
         End Property

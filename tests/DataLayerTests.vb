@@ -43,6 +43,15 @@ Public Class DataLayerTests
         Assert.True(checkPassword(Pwd, tenfileSys))
     End Sub
 
+    ' What THOAT writes before End: the access date, the rest of the licence file kept.
+    <Fact>
+    Public Sub NewAccessDateKeepsKeyPasswordAndRuns()
+        Assert.True(luuMatKhau("TEST VERSION", "01/01/2026", "02/01/2026", Pwd, 7, tenfileSys))
+        Assert.Equal(0, updateNewAccess(tenfileSys))
+        Assert.Equal(Today.ToString("dd/MM/yyyy"), getSystemParam(tenfileSys, "dateAccess"))
+        Assert.Equal({"TEST VERSION", Pwd, "7"}, {getProductKey(tenfileSys), getPassword(tenfileSys), getSystemParam(tenfileSys, "solan")})
+    End Sub
+
     <Fact>
     Public Sub ChecksNameTheExamCodesMissingSubjectKeyOrCleanKey()
         Sql("insert into mon values (1, 'Toán')", "insert into dethi values (101, 1)",

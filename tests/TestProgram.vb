@@ -1,9 +1,10 @@
-' Makes a fresh program folder for a test: the database from the shipped schema, no licence file.
+' Makes a fresh program folder for a test (the database from the shipped schema, no licence file)
+' and starts the program in it.
 Imports Mono.Data.Sqlite
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-Public Module TestProgram
+Friend Module TestProgram
     Public ReadOnly Property Folder() As String
         Get
             Return AutoMark.My.MyProject.Application.Info.DirectoryPath
@@ -27,6 +28,27 @@ Public Module TestProgram
         AutoMark.DiskUtil_Module.tenfileSys = AutoMark.My.MyProject.Application.Info.DirectoryPath & "\lib\system.dll"
         AutoMark.Module_Connect.noiket()
     End Sub
+
+    ' Closes what a previous test left open, makes a fresh program folder, starts Main as the
+    ' program does and registers the TEST VERSION trial in DatPwd, which Main opens when there is
+    ' no licence file. The menus are then unlocked.
+    Public Function StartProgram() As AutoMark.Main
+        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            f.Dispose()
+        Next
+        FreshFolder()
+        Dim main As AutoMark.Main = AutoMark.My.MyProject.Forms.Main
+        main.Show()
+        Application.DoEvents()
+        Dim d As AutoMark.DatPwd = AutoMark.My.MyProject.Forms.DatPwd
+        d.Key.Text = "TEST VERSION"
+        d.dateKey.Text = Now.ToString("dd/MM/yyyy")
+        d.Mkhau1.Text = "mk"
+        d.Mkhau2.Text = "mk"
+        d.Command1.PerformClick()
+        Application.DoEvents()
+        Return main
+    End Function
 
     ' Runs SQL on the program's connection.
     Public Sub Sql(ByVal ParamArray statements() As String)
