@@ -309,7 +309,7 @@ Partial Friend Class Main
         realfile = My.Application.Info.DirectoryPath & "\database\tracnghiem.mdb"
 		On Error GoTo myError
 		' Every error after this point, including a failed copy or an empty file name from a
-		' cancelled dialog, ends at myError.
+		' cancelled dialog, ends at myError, which reopens the database it had if it was closed.
 		Ch = MsgBox("file " & realfile & " đang tồn tại. Bạn muốn ghi đè?", MsgBoxStyle.OkCancel, "Confirm")
 		If Ch = vbOK Then
 			' The connection is closed before the copy so the database file is not held open while
@@ -323,6 +323,7 @@ Partial Friend Class Main
 		Exit Sub
 myError: 
 		MsgBox("Lỗi sao chép file", MsgBoxStyle.Critical, "Action fail")
+		If cn.State = ADODB.ObjectStateEnum.adStateClosed Then noiket()
 	End Sub
 	Public Sub SAOLUU_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SAOLUU.Click
         Saoluukq.Show()

@@ -60,15 +60,15 @@ Friend Class Nhapkhau
                 l_count = 0
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
                 Do While Not rds.EOF
-                    ' Only rows whose required, class and birthplace columns are all ADO type 202
+                    ' Only rows whose required, class (when chosen) and birthplace columns are all ADO type 202
                     ' (adVarWChar, a text column) are imported; any other row is skipped without a
                     ' message.
-                    If rds.Fields(truong3).Type = 202 And rds.Fields(truong4).Type = 202 And rds.Fields(truong1).Type = 202 And rds.Fields(truong2).Type = 202 And rds.Fields(truong6).Type = 202 Then
+                    If rds.Fields(truong3).Type = 202 And rds.Fields(truong4).Type = 202 And rds.Fields(truong1).Type = 202 And rds.Fields(truong2).Type = 202 And (truong6 = "" OrElse rds.Fields(truong6).Type = 202) Then
                         cnTemp = "insert into thisinh (madv,masv, holot,ten, lop"
                         ' Each value is cut to its column width (unit 2, ID 8, surname 50, given
                         ' name 10, class 5) and single quotes are doubled so the text stays inside
                         ' its literal, e.g. O'Hara becomes O''Hara.
-                        cnTemp2 = " values ('" & Replace(Strings.Left(rds.Fields(truong3).Value, 2), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong4).Value, 8), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong1).Value, 50), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong2).Value, 10), "'", "''") & "', '" & Replace(Strings.Left(rds.Fields(truong6).Value, 5), "'", "''") & "'"
+                        cnTemp2 = " values ('" & Replace(Strings.Left(rds.Fields(truong3).Value, 2), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong4).Value, 8), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong1).Value, 50), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong2).Value, 10), "'", "''") & "', '" & If(truong6 = "", "", Replace(Strings.Left(rds.Fields(truong6).Value, 5), "'", "''")) & "'"
                         If truong7 <> "" Then
                             Dim vType As Integer
                             vType = VarType(rds.Fields(truong7).Value)

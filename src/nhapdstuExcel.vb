@@ -171,7 +171,7 @@ L1:
             rs.MoveNext()
         Loop
         ' If no unit has a name, capnhatdv is shown instead.
-        If List1.Items.Count > 0 Then List1.SelectedIndex = 0 Else : capnhatdv.Show()
+        If List1.Items.Count > 0 Then List1.SelectedIndex = 0 Else capnhatdv.Show()
         rs.Close()
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     End Sub

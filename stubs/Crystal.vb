@@ -69,7 +69,7 @@ Namespace CrystalDecisions.Windows.Forms
         Public DisplayGroupTree As Boolean
         Public DisplayStatusBar As Boolean
         Private ReadOnly heading As New Label With {.Dock = DockStyle.Top, .AutoSize = True, .Name = "heading"}
-        Private ReadOnly grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .Name = "grid"}
+        Private ReadOnly grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .Name = "grid"}
         Private report As CrystalReports.Engine.ReportDocument
         Private loaded As Boolean
 

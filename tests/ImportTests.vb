@@ -106,6 +106,8 @@ Public Class ImportTests
         Next
         main.IMPEXCEL.PerformClick()
         Dim form As AutoMark.nhapdstuExcel = AutoMark.My.MyProject.Forms.nhapdstuExcel
+        ' There is a unit: the unit form does not open over the import form.
+        Assert.Empty(Application.OpenForms.OfType(Of AutoMark.capnhatdv)())
         form.Text1.Text = xls
         Using boxes As New MessageBoxes()
             form.Command2.PerformClick()
@@ -146,6 +148,15 @@ Public Class ImportTests
         End Using
         Assert.Equal("01,SV000010,Phạm,Cường,05/03/2001,Hà Nội,K2|02,SV000011,Vũ,Dung,,,K3",
                      Rows("select madv, masv, holot, ten, ngaysinh, noisinh, lop from thisinh order by masv"))
+
+        ' The class left blank: the rows come in with an empty class.
+        Sql("delete from thisinh")
+        form.List8.SelectedItem = ""
+        Using boxes As New MessageBoxes()
+            form.Command1.PerformClick()
+            Assert.EndsWith("2 mẩu tin đã được nhập khẩu", boxes.All)
+        End Using
+        Assert.Equal("SV000010,|SV000011,", Rows("select masv, lop from thisinh order by masv"))
     End Sub
 
     <Fact>

@@ -133,6 +133,21 @@ Public Class MarkingTests
     End Sub
 
     <Fact>
+    Public Sub TrialRunMarksAllKeysButTwoSheetsAndTheRestOnTheNextRun()
+        Dim main As AutoMark.Main = StartProgram()
+        Dim da As String = ThuMuc("thu_da", "DA"), bl As String = ThuMuc("thu_bl", "BL")
+        Ve(Path.Combine(da, "k103.jpg"), "", "103", "AAAA")
+        Ve(Path.Combine(bl, "s3.jpg"), "000003", "101", "ABCD")
+        Nap(main, da, False)
+        Nap(main, bl, True)
+        Cham(main, False)
+        Assert.Equal(3L, Dem("select count(*) from thongtindapan where trangthai = 1"))
+        Assert.Equal(1L, Dem("select count(*) from bailam where trangthai = '0'"))
+        Cham(main, False)
+        Assert.Equal(0L, Dem("select count(*) from bailam where trangthai = '0'"))
+    End Sub
+
+    <Fact>
     Public Sub KeyCheckNamesWhatIsMissingAndSheetsWithoutKeyGoBackForMarking()
         Dim main As AutoMark.Main = StartProgram()
         Sql("insert into mon values (1, 'Toán')", "insert into dethi values (101, 1)",

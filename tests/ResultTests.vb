@@ -26,8 +26,8 @@ Public Class ResultTests
     ' What a report viewer shows: its heading lines, then the sbd of each row in order.
     Private Function Shown(ByVal viewer As CrystalReportViewer) As String
         Dim rows As New List(Of String)
-        For Each r As DataRow In CType(CType(viewer.Controls.Find("grid", False)(0), DataGridView).DataSource, DataTable).Rows
-            rows.Add(CStr(r("sbd")))
+        For Each r As DataGridViewRow In CType(viewer.Controls.Find("grid", False)(0), DataGridView).Rows
+            rows.Add(Convert.ToString(r.Cells("sbd").Value))
         Next
         Return viewer.Controls.Find("heading", False)(0).Text.Replace(Environment.NewLine, "|") & "|" & String.Join(" ", rows)
     End Function

@@ -89,6 +89,7 @@ Public Class StartAndUtilityTests
             Dim form As Form = Part(GetType(CommonDialog), "form")
             If form Is Nothing OrElse Not form.Visible Then Exit Sub
             timer.Stop()
+            If name Is Nothing Then CType(Part(GetType(FileDialog), "cancelButton"), Button).PerformClick() : Exit Sub
             CType(Part(GetType(FileDialog), "fileNameComboBox"), ComboBox).Text = name
             CType(Part(GetType(FileDialog), "openSaveButton"), Button).PerformClick()
         End Sub
@@ -142,7 +143,7 @@ Public Class StartAndUtilityTests
     End Sub
 
     <Fact>
-    Public Sub SaoLuuToABadFileSaysSoAndKeepsTheData()
+    Public Sub SaoLuuToABadFileAndACancelledRestoreSaySoAndKeepTheData()
         Dim main As AutoMark.Main = StartProgram()
         Sql("insert into bailam (filename, sbd, made, trangthai) values ('bl.jpg', '000001', 101, '1')")
         main.SAOLUU.PerformClick()
@@ -152,6 +153,18 @@ Public Class StartAndUtilityTests
             Assert.Equal({"Lỗi sao chép file"}, boxes.Texts)
         End Using
         Assert.Equal(1, Count("bailam"))
+
+        ' A cancelled restore answered OK: the program goes on with the database it had.
+        Using boxes As New MessageBoxes(DialogResult.OK), dlg As New FileDialogAnswer(main.CommonDialog1Open, Nothing)
+            main.RESTORE.PerformClick()
+            Assert.Equal("Lỗi sao chép file", boxes.Texts.Last())
+        End Using
+        main.XOAKQ.PerformClick()
+        Forms.Xoaketquacu.xoabl.Checked = True
+        Using boxes As New MessageBoxes(DialogResult.Yes)
+            Forms.Xoaketquacu.Command1.PerformClick()
+        End Using
+        Assert.Equal(0, Count("bailam"))
     End Sub
 
     <Fact>

@@ -20,6 +20,9 @@
 ' and nhatky says which digit. With the save flag True a copy of the image with the marked cells
 ' outlined is written to the output folder as fileoutput; else fileoutput is the sheet itself.
 ' The form code must be a formAutomark row; the thresholds are taken from the arguments.
+' When the licence file's product key (its first line) is TEST VERSION, a run marks at most two
+' answer sheets (bailam), the trial's "mỗi lần chấm 2 bài"; the others stay waiting for the next run.
+' Keys are not counted.
 ' Not acted on: keepDirtySheet (argument 7) and the black-area filter (argument 8).
 Imports System.Drawing.Imaging
 Imports System.Runtime.InteropServices
@@ -31,6 +34,7 @@ Module Analyzer
     Dim tyLe As Double
     Dim thuMucRa As String
     Dim luuAnh As Boolean
+    Dim dungThu As Boolean
     ' Pixels of the sheet being read, one Integer (ARGB) a pixel, and its row width and cell side.
     Dim px() As Integer
     Dim rong, o As Integer
@@ -48,6 +52,7 @@ Module Analyzer
         Dim app As String
         thuMucRa = args(0).Replace("\", "/")
         luuAnh = (args(1) = "True")
+        dungThu = (File.ReadAllLines(args(5).Replace("\", "/"))(0) = "TEST VERSION")
         nguong = CInt(Val(args(3)))
         tyLe = Val(args(4))
         app = Path.GetDirectoryName(Path.GetDirectoryName(args(5).Replace("\", "/")))
@@ -114,6 +119,7 @@ Module Analyzer
                 If Not IsDBNull(rd(2)) AndAlso Val(rd(2)) = 0 Then ds.Add(New Object() {rd(0), CStr(rd(1))})
             End While
         End Using
+        If dungThu AndAlso ds.Count > 2 Then ds.RemoveRange(2, ds.Count - 2)
         For Each bl As Object() In ds
             Dim mafile As Object = bl(0)
             Dim fn As String = bl(1)
