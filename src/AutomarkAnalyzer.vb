@@ -154,6 +154,8 @@ Partial Public Class AutomarkAnalyzer
 		appDirectory = My.Application.Info.DirectoryPath
 		strDirectorymainfun = appDirectory & "\" & "lib"
 		strPathAutomark = Text3.Text
+		' A drive root such as C:\ ends in a backslash, which would escape the closing quote below.
+		If strPathAutomark.EndsWith("\") Then strPathAutomark &= "\"
 		If CheckBox3.CheckState = System.Windows.Forms.CheckState.Checked Then
 			bolOverwrite = "True"
 		Else
@@ -206,6 +208,7 @@ Partial Public Class AutomarkAnalyzer
 			Cursor.Current = Cursors.Default
 			' Runs whether or not java started.
 			waitting.Close()
+			myProc.Dispose()
 		End Try
 
 		Main.menuActive()
@@ -265,19 +268,19 @@ notAllowed:
             If Not IsDBNull(Built_Rs("threshold_RGB_white").Value) Then
                 Text5.Text = CStr(Built_Rs("threshold_RGB_white").Value)
                 ' Setting the slider fires Slider1_ValueChanged, which rewrites Text5. A stored
-                ' 250 therefore ends as 220, unless the slider already sat at 220 and no event
-                ' fires.
-                Slider1.Value = Math.Min(Built_Rs("threshold_RGB_white").Value, Slider1.Maximum)
+                ' 250 therefore ends as 220 and a stored 100 as 140, unless the slider already sat
+                ' there and no event fires.
+                Slider1.Value = Math.Max(Math.Min(Built_Rs("threshold_RGB_white").Value, Slider1.Maximum), Slider1.Minimum)
             Else
                 BadConfig = True
             End If
 
             If Not IsDBNull(Built_Rs("blackRatio").Value) Then
-                ' blackRatio is stored as a fraction. Example: 0.75 becomes 75, which must fall
-                ' within Slider2's 60..100 range.
+                ' blackRatio is stored as a fraction. Example: 0.75 becomes 75; a value outside
+                ' Slider2's 60..100 range is brought to its nearer end, so 0.5 ends as 60.
                 Dim thresValue As Integer = Val(Built_Rs("blackRatio").Value) * 100
                 Text6.Text = CStr(thresValue)
-                Slider2.Value = Val(thresValue)
+                Slider2.Value = Math.Max(Math.Min(thresValue, Slider2.Maximum), Slider2.Minimum)
             Else
                 BadConfig = True
             End If

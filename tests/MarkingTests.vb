@@ -110,6 +110,14 @@ Public Class MarkingTests
         Nap(main, ThuMuc("cham_bl", "BL"), True)
         Dim diem As String = "select group_concat(sbd || ':' || made || ':' || diem, ' ') from (select * from ketquatonghop order by sbd)"
 
+        ' A template whose thresholds lie below the sliders' ranges takes their lowest settings.
+        Sql("insert into formAutomark values ('AM00', 'Mẫu nhạt', 100, 0.5)")
+        main.CHAM.PerformClick()
+        Dim f As AutoMark.AutomarkAnalyzer = Open(Of AutoMark.AutomarkAnalyzer)()
+        f.ComboBox1.SelectedItem = "AM00"
+        Assert.Equal("140 60", f.Text5.Text & " " & f.Text6.Text)
+        f.ComboBox1.SelectedItem = "AM10"
+
         Assert.Contains("số lần còn lại: 10", Cham(main, False))
         Assert.Equal(9, getSoLanDung(tenfileSys))
         Assert.Equal("000001:101:7.5 000002:102:10.0", Dem(diem))
