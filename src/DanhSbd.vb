@@ -29,6 +29,7 @@ Partial Friend Class DanhSbd
             rs.Open(sqlStr, cn)
             If Not rs.EOF Then
                 MsgBox("Thí sinh đang có bài thi trong CSDL, không thể đánh SBD lại", MsgBoxStyle.Critical, "Action Fail")
+                rs.Close()
                 Exit Sub
             Else
                 rs.Close()
@@ -53,9 +54,11 @@ Partial Friend Class DanhSbd
         rs.Open(sqlStr, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If theodonvi Then
             track = ""
+            row = 0
             Do While Not rs.EOF
+                ' Each unit starts a new room; numbers go on from the previous unit's rooms.
                 p = 0
-                row = 1
+                row = row + 1
                 If Not (rs("madv").Value Is System.DBNull.Value) Then track = rs("madv").Value Else track = ""
                 track2 = track
                 '-- Same department--
@@ -67,8 +70,7 @@ Partial Friend Class DanhSbd
                         p = 1
                     End If
                     ' The number is (row - 1) * perRoom + p, padded to six digits: with 30 per
-                    ' room, the 5th candidate of room 2 gets "000035". In unit mode this restarts
-                    ' at 000001 for each unit.
+                    ' room, the 5th candidate of room 2 gets "000035".
                     If danhsbd Then rs("sbd").Value = Microsoft.VisualBasic.Right("000000" & Trim(Str((row - 1) * perRoom + p)), 6)
                     rs("phong").Value = row
                     rs.UpdateBatch()

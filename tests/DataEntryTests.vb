@@ -118,11 +118,12 @@ Public Class DataEntryTests
             f.Text1.Text = "2" : f.Check1.Checked = True : f.Check2.Checked = True : f.Check3.Checked = False
             f.Command1.PerformClick()
             Assert.Equal("SV000001:000004:2 SV000002:000001:1 SV000003:000003:2 SV000004:000002:1", Rows(numbers))
+            ' By unit: unit 02 starts a room of its own and goes on numbering from there.
             f.Check3.Checked = True : f.Command1.PerformClick()
-            Assert.Equal("SV000001:000003:2 SV000002:000001:1 SV000003:000001:1 SV000004:000002:1", Rows(numbers))
+            Assert.Equal("SV000001:000003:2 SV000002:000001:1 SV000003:000005:3 SV000004:000002:1", Rows(numbers))
             Sql("insert into bailam (filename, sbd) values ('a.jpg', '000003')")
             f.Check1.Checked = False : f.Command1.PerformClick()
-            Assert.Equal("SV000001:000003:2 SV000002:000001:1 SV000003:000001:1 SV000004:000002:1", Rows(numbers))
+            Assert.Equal("SV000001:000003:2 SV000002:000001:1 SV000003:000005:3 SV000004:000002:1", Rows(numbers))
             Assert.Equal("Thí sinh đang có bài thi trong CSDL, không thể đánh SBD lại", boxes.Texts(2))
         End Using
     End Sub
