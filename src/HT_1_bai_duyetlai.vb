@@ -60,6 +60,8 @@ Friend Class HT_1_bai_duyetlai
             RichTextBox1.AppendText(String.Format("Câu {0}: {1}", rs.Fields("sttcau").Value, rs.Fields("phuongan").Value) & vbCrLf)
             rs.MoveNext()
         End While
+        rs.Close()
+        rss.Close()
 
         Dim strps As String
         For Each r As DataGridViewRow In DataGridView1.Rows
@@ -74,10 +76,10 @@ Friend Class HT_1_bai_duyetlai
         If checkFile(fileOut) Then
             If checkFile(fileOut) Then
                 Dim fsize As String
-                ' Takes the dot plus the next three characters, so "scan.jpg" gives ".JPG". A name
-                ' with no dot or fewer than three characters after it throws here, and ".jpeg"
-                ' gives ".JPE", which goes to the shell branch.
-                fsize = fileOut.Substring(fileOut.LastIndexOf("."), 4).ToUpper()
+                ' Takes the dot plus at most the next three characters, so "scan.jpg" gives ".JPG".
+                ' A name with no dot gives "", and ".jpeg" gives ".JPE", which goes to the shell
+                ' branch.
+                fsize = Strings.Left(IO.Path.GetExtension(fileOut), 4).ToUpper()
                 If fsize = ".JPG" Then
                     pb1.ImageLocation = fileOut
                 Else
@@ -89,7 +91,7 @@ Friend Class HT_1_bai_duyetlai
         Else
             If checkFile(fn) Then
                 Dim fsize As String
-                fsize = fn.Substring(fn.LastIndexOf("."), 4).ToUpper()
+                fsize = Strings.Left(IO.Path.GetExtension(fn), 4).ToUpper()
                 If fsize = ".JPG" Then
                     pb1.ImageLocation = fn
                 Else
@@ -121,6 +123,7 @@ Friend Class HT_1_bai_duyetlai
                 nhatky = rs.Fields("nhatky").Value & ""
             Else
                 MsgBox("Lỗi cập nhật phiếu " & file_name)
+                rs.Close()
                 Return
             End If
             rs.Close()
@@ -188,15 +191,16 @@ Friend Class HT_1_bai_duyetlai
         ' currContent is captured in CellEnter before editing starts, so it still holds the
         ' previous answer for the log and the rollback.
         Dim oldContent As String = currContent
-        phuongan = DataGridView1.CurrentRow.Cells(1).Value.ToUpper()
+        ' A cleared cell holds a database null, which becomes "" here and is refused below.
+        phuongan = UCase(DataGridView1.CurrentRow.Cells(1).Value & "")
         Dim mafile As Integer = 0
         Dim nhatky As String = ""
         Dim rs As New ADODB.Recordset
         ' The upper-cased value is written back so the grid and the database hold the same letter.
         DataGridView1.CurrentRow.Cells(1).Value = phuongan
         ' Only upper-case input reaches this test, because the cell was upper-cased just above;
-        ' anything rejected is rolled back to the value from before the edit.
-        If validAnswer.IndexOf(phuongan) > -1 Then
+        ' anything but one letter A-D is rolled back to the value from before the edit.
+        If Len(phuongan) = 1 AndAlso validAnswer.IndexOf(phuongan) > -1 Then
             stringlenh = String.Format("SELECT mafile, nhatky FROM bailam where filename = '{0}'", Replace(file_name, "'", "''"))
             rs.Open(stringlenh, cn)
             If Not rs.EOF Then
@@ -204,6 +208,7 @@ Friend Class HT_1_bai_duyetlai
                 nhatky &= rs.Fields("nhatky").Value
             Else
                 MsgBox("không cập nhật được phương án cho file " & file_name)
+                rs.Close()
                 Return
             End If
 

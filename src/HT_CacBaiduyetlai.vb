@@ -106,9 +106,12 @@ Friend Class HT_CacBaiduyetlai
                 r = New ADODB.Recordset
                 r.Open(NewCommand(sqlstring, filename))
                 If Not r.EOF Then
-                    If Not DBNull.Value.Equals(r.Fields("mafile").Value) Then IDfile = r.Fields("mafile").Value
-                    sqlstring = "delete from chitietbailam where mafile=" & IDfile
-                    cn.Execute(sqlstring)
+                    ' A sheet with no mafile has no detail rows to delete.
+                    If Not DBNull.Value.Equals(r.Fields("mafile").Value) Then
+                        IDfile = r.Fields("mafile").Value
+                        sqlstring = "delete from chitietbailam where mafile=" & IDfile
+                        cn.Execute(sqlstring)
+                    End If
                     sqlstring = "Update bailam set trangthai = ?, nhatky='Yeu cau cham lai, ket qua da xoa' where filename = ?"
                     NewCommand(sqlstring, Trim(DataGridView1.Rows(i).Cells(6).Value), filename).Execute()
                     n = n + 1

@@ -17,9 +17,9 @@ Friend Class xemBlam
 		Command2.Enabled = False
 		Command3.Enabled = False
 		If DiskUtil_Module.checkFile(st) Then
-			' Compares the dot plus the next three characters, ignoring case, so "a.jpg" matches
-			' ".JPG".
-			s = st.Substring(st.LastIndexOf("."), 4).ToUpper
+			' Compares the dot plus at most the next three characters, ignoring case, so "a.jpg"
+			' matches ".JPG" and a name with no dot gives "".
+			s = Strings.Left(IO.Path.GetExtension(st), 4).ToUpper
 			If s = ".JPG" Then
 				Command2.Enabled = True
 				Command3.Enabled = True
@@ -56,6 +56,7 @@ Friend Class xemBlam
 			End If
 			rs.MoveNext()
 		End While
+		rs.Close()
 		If List1.Items.Count > 0 Then
 			List1.SelectedIndex = 0
 		End If
@@ -158,7 +159,7 @@ Friend Class xemBlam
         show_answer()
         st = List2.Text
         If DiskUtil_Module.checkFile(st) Then
-            s = st.Substring(st.LastIndexOf("."), 4).ToUpper
+            s = Strings.Left(IO.Path.GetExtension(st), 4).ToUpper
             If s = ".JPG" Then
                 ' Assigning ImageLocation loads the image asynchronously and raises
                 ' pb1_LoadCompleted when it finishes.
@@ -235,13 +236,13 @@ Friend Class xemBlam
                     ' Shows the count as "correct/total", for example "32/40".
                     Text2.Text = rsKetQuaTongHop("socaudung").Value
                 Else
-                    TextBox1.Text = "0"
+                    Text2.Text = "0"
                 End If
 
                 If Not DBNull.Value.Equals(rsKetQuaTongHop("socau").Value) Then
 					Text2.Text = Text2.Text & "/" & rsKetQuaTongHop("socau").Value
                 Else
-                    TextBox1.Text = CStr(0)
+                    Text2.Text = Text2.Text & "/" & CStr(0)
                 End If
 
                 If Not DBNull.Value.Equals(rsKetQuaTongHop("diem").Value) Then
@@ -262,6 +263,7 @@ Friend Class xemBlam
 			' Copies the ADO recordset into a DataTable. The column order sttcau, phuongan, dapan
 			' fixes the indexes 0, 1 and 2 used below.
 			da.Fill(ds, rs, "Chitietbailam")
+			rs.Close()
 			DataGridView1.DataSource = ds.Tables("Chitietbailam")
 			DataGridView1.Columns(0).HeaderText = "Câu"
 			DataGridView1.Columns(1).HeaderText = "TL"

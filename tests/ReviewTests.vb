@@ -101,11 +101,14 @@ Public Class ReviewTests
             TypeAnswer(view.DataGridView1, 1, "c")
             Assert.Equal("C", Value("select phuongan from chitietbailam where mafile = 1 and sttcau = 2"))
             Assert.Equal("2:->C, ", Value("select nhatky from bailam where mafile = 1"))
-            TypeAnswer(view.DataGridView1, 2, "E")
+            ' Neither a letter past D, two letters nor a cleared cell is taken.
+            For Each bad As String In {"E", "AB", ""}
+                TypeAnswer(view.DataGridView1, 2, bad)
+            Next
             Assert.Equal("AC", view.DataGridView1.Rows(2).Cells(1).Value)
             Assert.Equal("AC", Value("select phuongan from chitietbailam where mafile = 1 and sttcau = 3"))
             view.Command1.PerformClick()
-            Assert.Equal("Nhập phương án sai.Phương án phải là kí tự [A-D]", boxes.All)
+            Assert.Equal(Enumerable.Repeat("Nhập phương án sai.Phương án phải là kí tự [A-D]", 3), boxes.Texts)
         End Using
         Assert.Equal("0 - chấm lại", g.Rows(r1).Cells(6).Value)
 
