@@ -13,6 +13,7 @@ Partial Public Class PrnDetailExcel
         rsrecord = New ADODB.Recordset
         Dim cmdlist As ADODB.Command
         cmdlist = New ADODB.Command
+        Dim xlApp As Microsoft.Office.Interop.Excel.Application
         Cursor.Current = Cursors.WaitCursor
         waitting.Show()
         Try
@@ -27,7 +28,7 @@ Partial Public Class PrnDetailExcel
             ' Copies the ADODB recordset into the DataTable "tonghoptraloi" so it can be walked
             ' row by row.
             daL.Fill(dsL, rsrecord, "tonghoptraloi")
-            Dim xlApp As Microsoft.Office.Interop.Excel.Application
+            rsrecord.Close()
             xlApp = CreateObject("Excel.Application")
             Dim xlWbk As Microsoft.Office.Interop.Excel.Workbook = _
                     xlApp.Workbooks.Add(System.Type.Missing)
@@ -74,6 +75,8 @@ Partial Public Class PrnDetailExcel
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Warning", MessageBoxButtons.OK)
+            ' An Excel started before the failure is not left running unseen.
+            If xlApp IsNot Nothing Then xlApp.Quit()
         Finally
             ' Runs on failure too, so the cursor and wait form are always reset.
             Cursor.Current = Cursors.Default
@@ -93,10 +96,10 @@ Partial Public Class PrnDetailExcel
         rsmon.Open("select * from mon order by mamon", cn)
         Cursor.Current = Cursors.WaitCursor
         Do While Not rsmon.EOF
-            ' Subjects with no name are skipped, so neither list gets an entry.
+            ' Subjects with no name or no code are skipped, so neither list gets an entry.
             If Not (System.DBNull.Value.Equals(rsmon.Fields("tenmon").Value)) Then
-                List1.Items.Add(rsmon.Fields("tenmon").Value)
                 If Not (System.DBNull.Value.Equals(rsmon.Fields("mamon").Value)) Then
+                    List1.Items.Add(rsmon.Fields("tenmon").Value)
                     List2.Items.Add(rsmon.Fields("mamon").Value)
                 Else
                     Cursor.Current = Cursors.Default
@@ -139,6 +142,7 @@ Partial Public Class PrnDetailExcel
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Warning", MessageBoxButtons.OK)
         End Try
+        ps.Dispose()
         Main.menuActive()
         Me.Show()
     End Sub

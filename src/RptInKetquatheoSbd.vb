@@ -86,6 +86,8 @@ Friend Class RptInKetquatheoSbd
         myRS.Open(strSQL, cn)
         ' EOF and BOF are both true only when the query returned no rows.
         If myRS.EOF And myRS.BOF Then
+            myRS.Close()
+            rptDoc.Close()
             Me.Close()
             MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
         Else

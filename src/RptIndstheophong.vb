@@ -54,6 +54,8 @@ Friend Class RptIndstheophong
         rs.Open(sql, cn)
 		' EOF and BOF both true means no rows, so the screen closes and only a message is shown.
 		If (rs.EOF And rs.BOF) Then
+			rs.Close()
+			rpt.Close()
 			Me.Close()
 			MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
 		Else

@@ -48,6 +48,8 @@ Friend Class RptIndsvang
 		rs.Open(sql, cn)
 		' An empty result closes the screen instead of showing a blank report.
 		If (rs.EOF And rs.BOF) Then
+			rs.Close()
+			rpt.Close()
 			Me.Close()
 			MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
 		Else

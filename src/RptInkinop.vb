@@ -21,14 +21,14 @@ Friend Class RptInkinop
         Me.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Screen.PrimaryScreen.Bounds.Height) / 2)
         Me.CrystalReportViewer1.Top = 0
         Me.CrystalReportViewer1.Left = 0
-        Me.CrystalReportViewer1.Width = Me.Width
-        Me.CrystalReportViewer1.Height = Me.Height
+        Me.CrystalReportViewer1.Width = Me.ClientSize.Width
+        Me.CrystalReportViewer1.Height = Me.ClientSize.Height
     End Sub
     Private Sub RptInkinop_Resize(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Resize
         Me.CrystalReportViewer1.Top = 0
         Me.CrystalReportViewer1.Left = 0
-        Me.CrystalReportViewer1.Width = Me.Width
-        Me.CrystalReportViewer1.Height = Me.Height
+        Me.CrystalReportViewer1.Width = Me.ClientSize.Width
+        Me.CrystalReportViewer1.Height = Me.ClientSize.Height
     End Sub
 
     Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
@@ -44,6 +44,8 @@ Friend Class RptInkinop
         ' EOF and BOF are both true only when the recordset is empty. The form then closes and
         ' shows the message instead of an empty report.
         If rs.EOF And rs.BOF Then
+            rs.Close()
+            crystalReportDocument.Close()
             Me.Close()
             MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
         Else

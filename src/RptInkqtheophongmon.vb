@@ -75,6 +75,8 @@ Friend Class RptInkqtheophongmon
         r2.Open(strWhere, cn)
         ' An empty recordset closes the form with a message instead of showing the report.
         If r2.EOF And r2.BOF Then
+            r2.Close()
+            phieuthuphi.Close()
             Me.Close()
             MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
         Else

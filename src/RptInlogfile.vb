@@ -17,15 +17,15 @@ Friend Class RptInlogfile
 
         CrystalReportViewer1.Top = 0
         CrystalReportViewer1.Left = 0
-        CrystalReportViewer1.Width = Me.Width
-        CrystalReportViewer1.Height = Me.Height
+        CrystalReportViewer1.Width = Me.ClientSize.Width
+        CrystalReportViewer1.Height = Me.ClientSize.Height
     End Sub
 
     Private Sub RptInlogfile_Resize(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Resize
         CrystalReportViewer1.Top = 0
         CrystalReportViewer1.Left = 0
-        CrystalReportViewer1.Width = Me.Width
-        CrystalReportViewer1.Height = Me.Height
+        CrystalReportViewer1.Width = Me.ClientSize.Width
+        CrystalReportViewer1.Height = Me.ClientSize.Height
     End Sub
     ''' <summary>
     ''' The log report has no parameters, so only the data source is bound.
@@ -44,6 +44,8 @@ Friend Class RptInlogfile
         myRS.Open(strSQL, cn)
         ' With no rows, the window is closed before the message appears.
         If myRS.EOF And myRS.BOF Then
+            myRS.Close()
+            rptDoc.Close()
             Me.Close()
             MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
         Else

@@ -64,6 +64,8 @@ Friend Class RptInsotsMade
         ' EOF and BOF together mean no rows, so the window closes and the user is told instead of
         ' getting an empty report.
         If rs.EOF And rs.BOF Then
+            rs.Close()
+            rptdocument.Close()
             Me.Close()
             MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
         Else

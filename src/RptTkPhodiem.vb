@@ -63,6 +63,8 @@ Friend Class RptTkPhodiem
         End If
         myRS.Open(strSQL, cn)
         If myRS.EOF And myRS.BOF Then
+            myRS.Close()
+            rptDoc.Close()
             Me.Close()
             MsgBox("Không có dữ liệu thống kê", MsgBoxStyle.Information, "Info")
         Else

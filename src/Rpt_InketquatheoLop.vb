@@ -90,6 +90,8 @@ Public Class Rpt_InketquatheoLop
 		cmd.CommandText = sql
 		rs.Open(cmd)
 		If (rs.EOF And rs.BOF) Then
+			rs.Close()
+			rpt.Close()
 			Me.Close()
 			MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
 		Else

@@ -34,20 +34,21 @@ Friend Class Rpt_TK_theolop
 
     Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
         Dim makq As Integer
-        Dim selit As Integer
+        Dim selit As String
         Dim tenit As String
         Dim madv As String
         Dim strqrr As String
         strqrr = ""
         ' Val reads only the leading digits, so "12a" gives 12 and text without digits gives 0.
         makq = Val(tkPhodiem.List2.Text)
-        ' CInt raises an error when List1.Text is not numeric.
-        selit = CInt(tkPhodiem.List1.Text)
+        ' The subject caption, as the score distribution report shows it.
+        selit = tkPhodiem.List1.Text
         madv = Trim(tkPhodiem.List4.Text)
         tenit = Trim(tkPhodiem.List3.Text)
         Dim rs As New Recordset
         Dim cmd As New ADODB.Command
         Dim rptdocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument()
+        rptdocument.Load(My.Application.Info.DirectoryPath & "\reports\tktheolop.rpt")
         Cursor.Current = Cursors.WaitCursor
         ' The literal text "NULL" means no unit filter here; it is not a database null.
         If madv = "NULL" Then
@@ -72,12 +73,14 @@ Friend Class Rpt_TK_theolop
         rs.Open(cmd)
         ' EOF and BOF together mean no rows, so the window closes and the user is told.
         If rs.EOF And rs.BOF Then
+            rs.Close()
+            rptdocument.Close()
             Me.Close()
             MsgBox("Không có dữ liệu thống kê", MsgBoxStyle.Information, "Info")
         Else
             rptdocument.SetDataSource(rs)
             rptdocument.SetParameterValue(0, selit)
-            rptdocument.SetParameterValue(0, tenit)
+            rptdocument.SetParameterValue(1, tenit)
             Me.CrystalReportViewer1.ReportSource = rptdocument
         End If
         Cursor.Current = Cursors.Default

@@ -62,6 +62,8 @@ Friend Class Rpt_TK_tonghop
 
         ' EOF and BOF both true means the query returned no rows.
         If Rs.EOF And Rs.BOF Then
+            Rs.Close()
+            Report.Close()
             Me.Close()
             MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
         Else

@@ -29,6 +29,7 @@ Friend Class prnExcel
             dta = New OleDb.OleDbDataAdapter()
             ' The table name given here is the one read back below.
             dta.Fill(dts, rs, "ketquadiemthi")
+            rs.Close()
             'CReate Excel object
             XLApp = CreateObject("Excel.Application")
             xlBook = XLApp.Workbooks.Add
@@ -66,6 +67,8 @@ Friend Class prnExcel
             GC.Collect()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Warning", MessageBoxButtons.OK)
+            ' An Excel started before the failure is not left running unseen.
+            If XLApp IsNot Nothing Then XLApp.Quit()
         Finally
             System.Windows.Forms.Cursor.Current = Cursors.Default
             waitting.Close()
@@ -82,10 +85,10 @@ Friend Class prnExcel
         rs.Open("select * from mon order by mamon", cn)
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         Do While Not rs.EOF
-            ' A row with no tenmon adds nothing to either list.
+            ' A row with no tenmon or no mamon adds nothing to either list.
             If Not System.DBNull.Value.Equals(rs.Fields("tenmon").Value) Then
-                List1.Items.Add(rs.Fields("tenmon").Value)
                 If Not System.DBNull.Value.Equals(rs.Fields("mamon").Value) Then
+                    List1.Items.Add(rs.Fields("tenmon").Value)
                     List2.Items.Add(rs.Fields("mamon").Value)
                 Else
                     System.Windows.Forms.Cursor.Current = Cursors.Default

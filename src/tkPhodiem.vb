@@ -37,8 +37,8 @@ Friend Class tkPhodiem
         rd.Open("select * from mon order by mamon", cn)
         Do While Not rd.EOF
             If Not IsDBNull(rd.Fields("tenmon").Value) Then
-                List1.Items.Add(rd.Fields("tenmon").Value)
                 If Not IsDBNull(rd.Fields("mamon").Value) Then
+                    List1.Items.Add(rd.Fields("tenmon").Value)
                     List2.Items.Add(rd.Fields("mamon").Value)
                 Else
                     MsgBox("Mã môn không đúng", MsgBoxStyle.Critical, "Input Error")

@@ -40,6 +40,12 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Parameters(index) = val
         End Sub
 
+        ' Releases the report: its rows and parameter values are dropped.
+        Public Sub Close()
+            Data.Reset()
+            Parameters.Clear()
+        End Sub
+
         ' The rows as shown: the data, or the count of rows for each value of the counted column.
         Public Function Shown() As DataTable
             If CountBy Is Nothing Then Return Data

@@ -112,6 +112,16 @@ Public Class StatisticsTests
             Assert.Equal(6, t.Rows.Cast(Of DataRow).Sum(Function(r) CInt(r("sobai"))))
             Open(Of RptTkPhodiem)().Close() : Open(Of Rpt_Tk_tonghop)().Close()
 
+            ' The statistics by class, on the same choices: its report, both captions, counts per class.
+            Sql("update thisinh set lop = 'K1' where madv = '01'")
+            AutoMark.My.MyProject.Forms.Rpt_TK_theolop.Show()
+            Application.DoEvents()
+            Dim lop As ReportDocument = Report(Open(Of Rpt_TK_theolop)().CrystalReportViewer1)
+            Assert.Equal("THỐNG KÊ KẾT QUẢ THI THEO LỚP", lop.Title)
+            Assert.Equal({"[cho mọi môn]", "Tất cả các đơn vị"}, lop.Parameters.Values.Cast(Of String).ToArray())
+            Assert.Equal(":3, K1:3", Shown(Open(Of Rpt_TK_theolop)().CrystalReportViewer1))
+            Open(Of Rpt_TK_theolop)().Close()
+
             f.List3.SelectedIndex = f.List3.Items.IndexOf("Khoa A")
             f.List1.SelectedIndex = f.List1.Items.IndexOf("Lý")
             f.Command1.PerformClick()
