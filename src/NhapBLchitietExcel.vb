@@ -13,8 +13,8 @@ Public Class NhapBLchitietExcel
             Text1.Text = FolderBrowserDialog1.SelectedPath
             ' The classpath wildcard loads every jar in the lib folder beside the executable. Both
             ' it and the chosen folder are quoted so paths with spaces reach java as single
-            ' arguments.
-            Dim arg As String = " -cp """ & folder & "\*"" automark.ReadBailamCollection """ & Text1.Text & """"
+            ' arguments; a drive root's trailing backslash is doubled so it does not escape its quote.
+            Dim arg As String = " -cp """ & folder & "\*"" automark.ReadBailamCollection """ & Text1.Text & If(Text1.Text.EndsWith("\"), "\", "") & """"
             Main.formDisable()
             Me.Hide()
             Dim myProcess As New Process()
@@ -29,6 +29,7 @@ Public Class NhapBLchitietExcel
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "Warning", MessageBoxButtons.OK)
             End Try
+            myProcess.Dispose()
             ' This runs even when java cannot be started, because the exception is only shown and
             ' then swallowed.
             Main.menuActive()
@@ -86,12 +87,15 @@ Public Class NhapBLchitietExcel
         made = Trim(xlWorkSheet.Cells(fieldind, maxCot).Value)
         fieldind = 4
         Dim socauPhieu As Integer
-        socauPhieu = CInt((Trim(xlWorkSheet.Cells(fieldind, maxCot).Value)))
-        ' A blank candidate number or a question count of zero is treated as a bad layout.
-        If ((sbd = "") Or (socauPhieu = 0)) Then GoTo Format_Err
+        ' Val gives 0 for a blank or non-numeric count.
+        socauPhieu = Val((Trim(xlWorkSheet.Cells(fieldind, maxCot).Value)))
+        ' A blank candidate number, a question count of zero or a non-numeric exam code is treated
+        ' as a bad layout, before any earlier import of the file is deleted.
+        If ((sbd = "") Or (socauPhieu = 0) Or Not IsNumeric(made)) Then GoTo Format_Err
         If ((socauPhieu < 0) Or (socauPhieu > 100)) Then
             MsgBox("Số câu đáp án từ 1..100", MsgBoxStyle.Exclamation, "Input error")
             Load1FileExcel = False
+            xlApp.Quit()
             Exit Function
         End If
         ' From here on, any runtime error jumps to Format_Err.
@@ -111,6 +115,7 @@ Public Class NhapBLchitietExcel
                 sql = "DELETE from bailam where filename = '" & fnameSql & "'"
                 cn.Execute(sql)
             Else
+                xlApp.Quit()
                 GoTo Duplicated
             End If
         End If
@@ -142,10 +147,12 @@ duplicated:
 Format_Err:
         MsgBox("Lỗi định dạng tập tin không đúng: " & fname, MsgBoxStyle.Critical, "Format Error")
         Load1FileExcel = False
+        xlApp.Quit()
         Exit Function
 BailamError:
         MsgBox("Không import được file Excel chi tiết bài làm: " & fname, MsgBoxStyle.Critical, "Format Error")
         Load1FileExcel = False
+        xlApp.Quit()
     End Function
     Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
         Me.Close()

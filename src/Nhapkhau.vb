@@ -41,6 +41,8 @@ Friend Class Nhapkhau
 		' Unit, ID, surname and given name are required, matching the fields marked * on the form.
 		If truong3 = "" Or truong4 = "" Or truong1 = "" Or truong2 = "" Then
 			MsgBox("Phải chọn đủ các trường bắt buộc (*)")
+			ckn.Close()
+			ckn2.Close()
 		Else
 			sSQL = "select all " & truong3 & "," & truong4 & "," & truong1 & "," & truong2
 			If truong7 <> "" Then
@@ -52,7 +54,7 @@ Friend Class Nhapkhau
 			If truong6 <> "" Then
 				sSQL = sSQL & "," & truong6
 			End If
-			sSQL = sSQL & " from " & source
+			sSQL = sSQL & " from [" & source & "]"
 			rds.Open(sSQL, ckn2)
 			Dim k As MsgBoxResult = MsgBox("Nhập dữ liệu thí sinh từ bảng '" & source & "'?", MsgBoxStyle.OkCancel, "Confirm")
             If k = MsgBoxResult.Ok Then
@@ -93,7 +95,8 @@ Friend Class Nhapkhau
                             End If
                         End If
                         sSQL = cnTemp & ") " & cnTemp2 & ")"
-                        sSQL1 = "SELECT MASV FROM THISINH WHERE MASV='" & Replace(rds.Fields(truong4).Value, "'", "''") & "'"
+                        ' The ID is looked up cut to 8 characters, as it is inserted.
+                        sSQL1 = "SELECT MASV FROM THISINH WHERE MASV='" & Replace(Strings.Left(rds.Fields(truong4).Value, 8), "'", "''") & "'"
                         rda.Open(sSQL1, ckn)
                         ' Insert only when the ID is not already in thisinh, so repeating an
                         ' import adds nothing twice; l_count counts inserted rows only.
@@ -220,7 +223,7 @@ L1:
 		List7.Items.Add("")
 		List8.Items.Add("")
 		' All columns are opened only to read their names.
-		sSQL = "select * from " & List1.Text
+		sSQL = "select * from [" & List1.Text & "]"
 		rds.Open(sSQL, cnn)
 		i = rds.Fields.Count
 		For n = 0 To i - 1

@@ -20,8 +20,8 @@ Friend Class nhapdapanExcel
             ' The lib folder is quoted with a trailing \* so the JVM puts every jar in lib on the
             ' classpath, and the chosen folder is quoted so spaces survive. With the app in C:\App
             ' and D:\Keys picked, this gives -cp "C:\App\lib\*" automark.ReadExcelCollection
-            ' "D:\Keys".
-            arguments = " -cp """ & libdir & "\*"" automark.ReadExcelCollection """ & Text1.Text & """"
+            ' "D:\Keys". A drive root's trailing backslash is doubled so it does not escape its quote.
+            arguments = " -cp """ & libdir & "\*"" automark.ReadExcelCollection """ & Text1.Text & If(Text1.Text.EndsWith("\"), "\", "") & """"
             ' Main.formDisable runs before the process starts and Main.menuActive runs after it,
             ' even when the start throws, so the two calls always pair up.
             Main.formDisable()
@@ -41,6 +41,7 @@ Friend Class nhapdapanExcel
                 ' still closes below.
                 MessageBox.Show(ex.Message, "Warning", MessageBoxButtons.OK)
             End Try
+            nProcess.Dispose()
             Main.menuActive()
             Me.Close()
         End If

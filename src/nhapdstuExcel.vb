@@ -29,11 +29,11 @@ Friend Class nhapdstuExcel
         Current = System.Windows.Forms.Cursors.WaitCursor
         Dim masv, holot, ten, ngaysinh, noisinh, lop As String
         Dim rs As New ADODB.Recordset
+        Dim xlsApp As Microsoft.Office.Interop.Excel.Application
+        ' Khai báo xlsApp là  đối tượng ứng dụng Excel .
         If filename <> "" Then
             waitting.Show()
 
-            Dim xlsApp As Microsoft.Office.Interop.Excel.Application
-            ' Khai báo xlsApp là  đối tượng ứng dụng Excel .
             Dim xlsBook As Microsoft.Office.Interop.Excel.Workbook
             ' Khai báo xlsBook là  đối tượng tập tin (workbok) Excel .
             Dim xlsSheet As Microsoft.Office.Interop.Excel.Worksheet
@@ -75,7 +75,7 @@ Friend Class nhapdstuExcel
             Dim sosinhvien As Integer = 0
 
             ' From here on, any error, including a database error, is reported as a file format
-            ' error.
+            ' error with its own description, and Excel is quit.
             On Error GoTo L0
 
 
@@ -131,8 +131,12 @@ Friend Class nhapdstuExcel
             Loop
             waitting.Hide()
             MsgBox(sosinhvien & " mẩu tin đã được nhập. Các mẩu tin không nhập được xuất ra trong file Excel: ", MsgBoxStyle.Information, "Info")
-            xlsApp.Visible = True
-            xlsApp.Quit()
+            ' Excel is left open on the "Not Imported" sheet when a code was rejected.
+            If i > 1 Then
+                xlsApp.Visible = True
+            Else
+                xlsApp.Quit()
+            End If
         End If
 
         If rs.State = ADODB.ObjectStateEnum.adStateOpen Then
@@ -141,7 +145,9 @@ Friend Class nhapdstuExcel
         GoTo L1
 
 L0:
-        MsgBox("Lỗi: tập tin sai dịnh dạng", MsgBoxStyle.Critical, "Format Error")
+        MsgBox("Lỗi: tập tin sai dịnh dạng" & vbCrLf & Err.Description, MsgBoxStyle.Critical, "Format Error")
+        If rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
+        xlsApp.Quit()
 L1:
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
         waitting.Close()

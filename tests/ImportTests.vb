@@ -125,26 +125,28 @@ Public Class ImportTests
         Using c As New SqliteConnection("Data Source=" & other)
             c.Open()
             Using cmd As SqliteCommand = c.CreateCommand()
-                cmd.CommandText = "create table hocsinh (dv text, ma text, ho text, ten text, ngay text, noi text, lop text);" &
-                    "insert into hocsinh values ('01', 'SV000010', 'Phạm', 'Cường', '2001-03-05', 'Hà Nội', 'K2');" &
-                    "insert into hocsinh values ('02', 'SV000011', 'Vũ', 'Dung', null, null, 'K3')"
+                ' A table name with a space, and an ID longer than the 8 characters kept.
+                cmd.CommandText = "create table [hoc sinh] (dv text, ma text, ho text, ten text, ngay text, noi text, lop text);" &
+                    "insert into [hoc sinh] values ('01', 'SV000010', 'Phạm', 'Cường', '2001-03-05', 'Hà Nội', 'K2');" &
+                    "insert into [hoc sinh] values ('02', 'SV0000111', 'Vũ', 'Dung', null, null, 'K3')"
                 cmd.ExecuteNonQuery()
             End Using
         End Using
         Dim main As AutoMark.Main = StartProgram()
-        Using New Dialogs(other)
+        Using dialogs As New Dialogs(other), boxes As New MessageBoxes()
             main.NKTS.PerformClick()
+            Assert.Empty(boxes.Texts)
         End Using
         Dim form As AutoMark.Nhapkhau = AutoMark.My.MyProject.Forms.Nhapkhau
-        Assert.Equal("hocsinh", form.List1.Text)
+        Assert.Equal("hoc sinh", form.List1.Text)
         Using boxes As New MessageBoxes()
             form.Command1.PerformClick()
             form.List7.SelectedItem = "dv" : form.List6.SelectedItem = "ma" : form.List2.SelectedItem = "ho" : form.List3.SelectedItem = "ten"
             form.List4.SelectedItem = "ngay" : form.List5.SelectedItem = "noi" : form.List8.SelectedItem = "lop"
             form.Command1.PerformClick()
             form.Command1.PerformClick()
-            Assert.Equal("Phải chọn đủ các trường bắt buộc (*) | Nhập dữ liệu thí sinh từ bảng 'hocsinh'? | 2 mẩu tin đã được nhập khẩu | " &
-                         "Nhập dữ liệu thí sinh từ bảng 'hocsinh'? | 0 mẩu tin đã được nhập khẩu", boxes.All)
+            Assert.Equal("Phải chọn đủ các trường bắt buộc (*) | Nhập dữ liệu thí sinh từ bảng 'hoc sinh'? | 2 mẩu tin đã được nhập khẩu | " &
+                         "Nhập dữ liệu thí sinh từ bảng 'hoc sinh'? | 0 mẩu tin đã được nhập khẩu", boxes.All)
         End Using
         Assert.Equal("01,SV000010,Phạm,Cường,05/03/2001,Hà Nội,K2|02,SV000011,Vũ,Dung,,,K3",
                      Rows("select madv, masv, holot, ten, ngaysinh, noisinh, lop from thisinh order by masv"))
