@@ -119,7 +119,7 @@ Friend Class CapnhatTs
         grd.ColWidth(4) = 1000
         grd.ColWidth(5) = 4400
         grd.ColWidth(6) = 700
-        grd.ColWidth(6) = 700
+        grd.ColWidth(7) = 700
 
         Dim rs As New ADODB.Recordset
         'Neu chua co du lieu thi khong cho hien thi form nay
@@ -321,10 +321,10 @@ Friend Class CapnhatTs
         Dim rs As New ADODB.Recordset
         Dim sql, ma, masv As String
         Dim i, j As Integer
-        masv = Trim(TextBox1.Text)
+        masv = Trim(grd.TextMatrix(grd.Row, 1))
 
         ' Deletion is refused while any bailam row links to this examinee through sbd. masv comes
-        ' from TextBox1, so the text boxes must show the selected row.
+        ' from the selected grid row, the row that is removed below.
         rs = openCmd("select masv from bailam, thisinh where bailam.sbd=thisinh.sbd and masv= ?", masv)
 
         If rs.EOF() Then

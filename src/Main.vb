@@ -309,7 +309,8 @@ Partial Friend Class Main
         realfile = My.Application.Info.DirectoryPath & "\database\tracnghiem.mdb"
 		On Error GoTo myError
 		' Every error after this point, including a failed copy or an empty file name from a
-		' cancelled dialog, ends at myError, which reopens the database it had if it was closed.
+		' cancelled dialog, ends at myError, which reopens the database it had if it was closed
+		' and puts the cursor back.
 		Ch = MsgBox("file " & realfile & " đang tồn tại. Bạn muốn ghi đè?", MsgBoxStyle.OkCancel, "Confirm")
 		If Ch = vbOK Then
 			' The connection is closed before the copy so the database file is not held open while
@@ -324,6 +325,7 @@ Partial Friend Class Main
 myError: 
 		MsgBox("Lỗi sao chép file", MsgBoxStyle.Critical, "Action fail")
 		If cn.State = ADODB.ObjectStateEnum.adStateClosed Then noiket()
+		Cursor.Current = Cursors.Default
 	End Sub
 	Public Sub SAOLUU_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles SAOLUU.Click
         Saoluukq.Show()
