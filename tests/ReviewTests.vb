@@ -178,7 +178,7 @@ Public Class ReviewTests
             Assert.Equal(Path.Combine(dir, "k" & k(0) & ".jpg"), f.List1.Text)
             Assert.Equal(k(1), String.Join("|", f.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(
                 Function(r) String.Join(" ", r.Cells(0).Value, r.Cells(1).Value, r.Cells(2).Value))))
-            WaitFor(Function() f.pb1.Image IsNot Nothing)
+            WaitFor(Function() f.pb1.Image IsNot Nothing AndAlso f.pb1.Image IsNot f.pb1.InitialImage)
             Assert.Equal(Path.Combine(dir, "k" & k(0) & "_out.jpg"), f.pb1.ImageLocation)
         Next
         f.Command1.PerformClick()

@@ -36,6 +36,9 @@ Friend Module TestProgram
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
             f.Dispose()
         Next
+        ' What they held is finalized now, not on the finalizer thread while this test draws.
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         FreshFolder()
         Dim main As AutoMark.Main = AutoMark.My.MyProject.Forms.Main
         main.Show()
