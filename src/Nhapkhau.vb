@@ -181,7 +181,7 @@ L1:
 		CommonDialog1Open.Filter = "Access (*.mdb)|*.mdb|All files (*.*)|*.*"
 		CommonDialog1Open.DefaultExt = "mdb"
 		CommonDialog1Open.Title = "File to Import"
-		CommonDialog1Open.InitialDirectory = My.Application.Info.DirectoryPath & "\Database"
+		CommonDialog1Open.InitialDirectory = My.Application.Info.DirectoryPath & "\database"
 		CommonDialog1Open.ShowDialog()
 		Text1.Text = Trim(CommonDialog1Open.FileName)
 		

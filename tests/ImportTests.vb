@@ -139,6 +139,8 @@ Public Class ImportTests
         End Using
         Dim form As AutoMark.Nhapkhau = AutoMark.My.MyProject.Forms.Nhapkhau
         Assert.Equal("hoc sinh", form.List1.Text)
+        ' The file dialog opens in the database folder, not in the folder Mono's dialog last showed.
+        Assert.True(Directory.Exists(form.CommonDialog1Open.InitialDirectory))
         Using boxes As New MessageBoxes()
             form.Command1.PerformClick()
             form.List7.SelectedItem = "dv" : form.List6.SelectedItem = "ma" : form.List2.SelectedItem = "ho" : form.List3.SelectedItem = "ten"
