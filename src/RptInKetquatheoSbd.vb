@@ -43,7 +43,6 @@ Friend Class RptInKetquatheoSbd
         Dim ngaythi As String = inkqtheoSbd.Text3.Text
         Dim nhom As String = inkqtheoSbd.Text4.Text
         Dim madv As String = Trim(inkqtheoSbd.List3.Text)
-        Dim ngay As String = inkqtheoSbd.List2.Text
         Dim mamon As String = inkqtheoSbd.List4.Text
         Dim mon As String = inkqtheoSbd.List1.Text
         Dim myRS As New ADODB.Recordset

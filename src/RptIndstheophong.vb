@@ -38,15 +38,11 @@ Friend Class RptIndstheophong
 		Dim sql As String
 		Dim rpt As ReportDocument
 		Dim rs As Recordset
-		Dim tenmon As String
-        Dim sttd As String
-		Dim tkmon As String
+        Dim phong As String
 		ky = indstheophong.Text2.Text
 		nam = indstheophong.Text3.Text
 		msdv = indstheophong.Text4.Text
-        sttd = indstheophong.List2.Text
-        tenmon = indstheophong.List3.Text
-        tkmon = indstheophong.List1.Text
+        phong = indstheophong.List2.Text
 		rs = New Recordset
 		rpt = New ReportDocument
 		rpt.Load(My.Application.Info.DirectoryPath & "\reports\indstheophong.rpt")
@@ -61,7 +57,7 @@ Friend Class RptIndstheophong
 		Else
 			rpt.SetDataSource(rs)
 			' Indexes 0 to 3 must follow the parameter order defined in indstheophong.rpt.
-			rpt.SetParameterValue(0, sttd)
+			rpt.SetParameterValue(0, phong)
 			rpt.SetParameterValue(1, ky)
 			rpt.SetParameterValue(2, nam)
 			rpt.SetParameterValue(3, msdv)

@@ -26,22 +26,22 @@ Friend Class RptInkqtheophongmon
     End Sub
 
     Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
-        Dim sotheotendv, sotheott, sotheonam, strWhere, mamon, sochuso, sotheotenmon As String
+        Dim diadiem, donvitochuc, namhoc, strWhere, mamon, sochuso, kythi As String
         Dim madv, tenphong As String
         mamon = Trim(inkqtheophongmon.List2.Text)
         tenphong = Trim(inkqtheophongmon.List3.Text)
         madv = Trim(inkqtheophongmon.List5.Text)
         strWhere = ""
-        sotheotenmon = inkqtheophongmon.Text1.Text
-        sotheott = inkqtheophongmon.Text2.Text
-        sotheotendv = inkqtheophongmon.Text3.Text
-        sotheonam = inkqtheophongmon.Text4.Text
+        kythi = inkqtheophongmon.Text1.Text
+        donvitochuc = inkqtheophongmon.Text2.Text
+        diadiem = inkqtheophongmon.Text3.Text
+        namhoc = inkqtheophongmon.Text4.Text
         sochuso = inkqtheophongmon.List1.Text
 
         Dim r2 As New ADODB.Recordset
-        Dim phieuthuphi As CrystalDecisions.CrystalReports.Engine.ReportDocument
-        phieuthuphi = New CrystalDecisions.CrystalReports.Engine.ReportDocument
-        phieuthuphi.Load(My.Application.Info.DirectoryPath & "\reports\inkqtheophongmon.rpt")
+        Dim rptDoc As CrystalDecisions.CrystalReports.Engine.ReportDocument
+        rptDoc = New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        rptDoc.Load(My.Application.Info.DirectoryPath & "\reports\inkqtheophongmon.rpt")
         Cursor.Current = Cursors.WaitCursor
         ' This caption leaves the room filter empty, and the other caption below matches rows with
         ' no room. Any other caption goes through Val, so "12 A" adds phong = 12 and a non-numeric
@@ -76,19 +76,19 @@ Friend Class RptInkqtheophongmon
         ' An empty recordset closes the form with a message instead of showing the report.
         If r2.EOF And r2.BOF Then
             r2.Close()
-            phieuthuphi.Close()
+            rptDoc.Close()
             Me.Close()
             MsgBox("Không có dữ liệu để in", MsgBoxStyle.Information, "Info")
         Else
-            phieuthuphi.SetDataSource(r2)
+            rptDoc.SetDataSource(r2)
             ' These are five parameters in the report's order. sochuso is passed as the List1 text
             ' unchanged.
-            phieuthuphi.SetParameterValue(0, sotheotenmon)
-            phieuthuphi.SetParameterValue(1, sotheott)
-            phieuthuphi.SetParameterValue(2, sotheotendv)
-            phieuthuphi.SetParameterValue(3, sotheonam)
-            phieuthuphi.SetParameterValue(4, sochuso)
-            CrystalReportViewer1.ReportSource = phieuthuphi
+            rptDoc.SetParameterValue(0, kythi)
+            rptDoc.SetParameterValue(1, donvitochuc)
+            rptDoc.SetParameterValue(2, diadiem)
+            rptDoc.SetParameterValue(3, namhoc)
+            rptDoc.SetParameterValue(4, sochuso)
+            CrystalReportViewer1.ReportSource = rptDoc
         End If
         Cursor.Current = Cursors.Default
     End Sub

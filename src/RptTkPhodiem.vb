@@ -28,10 +28,10 @@ Friend Class RptTkPhodiem
         Dim strSQL As String = ""
         ' Val keeps only the numeric part of the subject code. The result is compared with mamon
         ' as a number.
-        Dim syear As String = Val(tkPhodiem.List2.Text)
+        Dim mamon As String = Val(tkPhodiem.List2.Text)
         Dim mon As String = tkPhodiem.List1.Text
-        Dim md As String = Trim(tkPhodiem.List4.Text)
-        Dim lecture As String = Trim(tkPhodiem.List3.Text)
+        Dim madv As String = Trim(tkPhodiem.List4.Text)
+        Dim tendv As String = Trim(tkPhodiem.List3.Text)
         Dim myRS As New ADODB.Recordset
         Dim rptDoc As ReportDocument
         rptDoc = New ReportDocument
@@ -40,25 +40,25 @@ Friend Class RptTkPhodiem
         Windows.Forms.Cursor.Current = Cursors.WaitCursor
         ' The literal text "NULL" drops the unit filter. An empty unit keeps only rows with no
         ' unit. Any other text matches that unit.
-        If md = "NULL" Then
+        If madv = "NULL" Then
             ' The first subject entry means all subjects, so the subject filter is left out.
             If tkPhodiem.List1.SelectedIndex = 0 Then
                 strSQL = "select * from ketquatonghop "
             Else
-                strSQL = "select * from ketquatonghop where mamon=" & syear
+                strSQL = "select * from ketquatonghop where mamon=" & mamon
             End If
-        ElseIf md = "" Then
+        ElseIf madv = "" Then
             If tkPhodiem.List1.SelectedIndex = 0 Then
                 strSQL = "select * from ketquatonghop where isnull(madv)"
             Else
-                strSQL = "select * from ketquatonghop where isnull(madv)and mamon=" & syear
+                strSQL = "select * from ketquatonghop where isnull(madv)and mamon=" & mamon
             End If
         Else
             If tkPhodiem.List1.SelectedIndex = 0 Then
                 ' Single quotes are doubled so the unit code stays inside its string literal.
-                strSQL = "select * from ketquatonghop where madv = '" & Replace(md, "'", "''") & "'"
+                strSQL = "select * from ketquatonghop where madv = '" & Replace(madv, "'", "''") & "'"
             Else
-                strSQL = "select * from ketquatonghop where madv = '" & Replace(md, "'", "''") & "' and mamon=" & syear
+                strSQL = "select * from ketquatonghop where madv = '" & Replace(madv, "'", "''") & "' and mamon=" & mamon
             End If
         End If
         myRS.Open(strSQL, cn)
@@ -73,7 +73,7 @@ Friend Class RptTkPhodiem
             ' Parameter 0 is the subject caption and parameter 1 is the unit text. They must match
             ' the order in phodiem.rpt.
             rptDoc.SetParameterValue(0, mon)
-            rptDoc.SetParameterValue(1, lecture)
+            rptDoc.SetParameterValue(1, tendv)
             CrystalReportViewer1.ReportSource = rptDoc
         End If
 

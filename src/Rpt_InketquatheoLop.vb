@@ -29,61 +29,59 @@ Public Class Rpt_InketquatheoLop
 	End Sub
 	
 	Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
-		Dim nam As String
+		Dim diadiem As String
 		Dim ky As String
-		Dim msdv As String
-        Dim sainhanh As String
-        Dim sainhanh1 As String
-        Dim sainhanh2 As String
-        Dim sainhanh3 As String
-        Dim sainhanh4 As String
+		Dim nhom As String
+        Dim ngaythi As String
+        Dim madv As String
+        Dim mamon As String
+        Dim mon As String
 		Dim rpt As ReportDocument
 		Dim rs As Recordset
 		Dim cmd As New ADODB.Command
 		Dim sql As String = ""
 		ky = inkqtheoSbd.Text1.Text
-		nam = inkqtheoSbd.Text2.Text
-        sainhanh = inkqtheoSbd.Text3.Text
-        msdv = inkqtheoSbd.Text4.Text
+		diadiem = inkqtheoSbd.Text2.Text
+        ngaythi = inkqtheoSbd.Text3.Text
+        nhom = inkqtheoSbd.Text4.Text
         ' Trimmed so the comparison with "TC" below ignores surrounding spaces.
-        sainhanh1 = Trim(inkqtheoSbd.List3.Text)
-        sainhanh2 = inkqtheoSbd.List2.Text
-        sainhanh3 = inkqtheoSbd.List4.Text
-        sainhanh4 = inkqtheoSbd.List1.Text
+        madv = Trim(inkqtheoSbd.List3.Text)
+        mamon = inkqtheoSbd.List4.Text
+        mon = inkqtheoSbd.List1.Text
 		rs = New Recordset
 		rpt = New ReportDocument
 		rpt.Load(My.Application.Info.DirectoryPath & "\reports\ketquatheolop.rpt")
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 		
-        ' sainhanh4 becomes the subject caption: a fixed all-subjects text when no subject code is
+        ' mon becomes the subject caption: a fixed all-subjects text when no subject code is
         ' given, otherwise the list text with a prefix.
-        If sainhanh3 = "" Then
-            sainhanh4 = "Tất cả các môn"
+        If mamon = "" Then
+            mon = "Tất cả các môn"
         Else
-            sainhanh4 = "Môn: " & sainhanh4
+            mon = "Môn: " & mon
         End If
 
         ' "TC" drops the madv filter; any other value, even an empty one, filters on it.
-        If sainhanh1 = "TC" Then
-            If sainhanh3 = "" Then
+        If madv = "TC" Then
+            If mamon = "" Then
                 sql = "select * from ketquatonghop order by lop,sbd"
             Else
                 sql = "select * from ketquatonghop where mamon=? order by lop,sbd"
                 ' Val turns leading digits into a number, so "12a" gives 12 and "abc" gives 0.
-                cmd.Parameters.Append(cmd.CreateParameter("mamon", ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , Val(sainhanh3)))
+                cmd.Parameters.Append(cmd.CreateParameter("mamon", ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , Val(mamon)))
             End If
         Else
-            If sainhanh3 = "" Then
+            If mamon = "" Then
                 sql = "select * from ketquatonghop where madv=? order by lop,sbd, made"
                 ' A variable-length ADO parameter needs a size of at least 1, so an empty
-                ' sainhanh1 still binds.
-                cmd.Parameters.Append(cmd.CreateParameter("madv", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(sainhanh1), 1), sainhanh1))
+                ' madv still binds.
+                cmd.Parameters.Append(cmd.CreateParameter("madv", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(madv), 1), madv))
             Else
                 sql = "select * from ketquatonghop where mamon=? and madv = ? order by lop,sbd"
                 ' The placeholders are positional, so mamon must be appended before madv to match
                 ' the query.
-                cmd.Parameters.Append(cmd.CreateParameter("mamon", ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , Val(sainhanh3)))
-                cmd.Parameters.Append(cmd.CreateParameter("madv", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(sainhanh1), 1), sainhanh1))
+                cmd.Parameters.Append(cmd.CreateParameter("mamon", ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , Val(mamon)))
+                cmd.Parameters.Append(cmd.CreateParameter("madv", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, Math.Max(Len(madv), 1), madv))
             End If
         End If
 		cmd.ActiveConnection = cn
@@ -97,10 +95,10 @@ Public Class Rpt_InketquatheoLop
 		Else
 			rpt.SetDataSource(rs)
 			rpt.SetParameterValue(0, ky)
-			rpt.SetParameterValue(1, nam)
-            rpt.SetParameterValue(2, sainhanh)
-            rpt.SetParameterValue(3, sainhanh4)
-            rpt.SetParameterValue(4, msdv)
+			rpt.SetParameterValue(1, diadiem)
+            rpt.SetParameterValue(2, ngaythi)
+            rpt.SetParameterValue(3, mon)
+            rpt.SetParameterValue(4, nhom)
 			CrystalReportViewer1.ReportSource = rpt
 		End If
 		System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default

@@ -33,18 +33,18 @@ Friend Class Rpt_TK_theolop
     End Sub
 
     Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
-        Dim makq As Integer
-        Dim selit As String
-        Dim tenit As String
+        Dim mamon As Integer
+        Dim tenmon As String
+        Dim tendv As String
         Dim madv As String
         Dim strqrr As String
         strqrr = ""
         ' Val reads only the leading digits, so "12a" gives 12 and text without digits gives 0.
-        makq = Val(tkPhodiem.List2.Text)
+        mamon = Val(tkPhodiem.List2.Text)
         ' The subject caption, as the score distribution report shows it.
-        selit = tkPhodiem.List1.Text
+        tenmon = tkPhodiem.List1.Text
         madv = Trim(tkPhodiem.List4.Text)
-        tenit = Trim(tkPhodiem.List3.Text)
+        tendv = Trim(tkPhodiem.List3.Text)
         Dim rs As New Recordset
         Dim cmd As New ADODB.Command
         Dim rptdocument As New CrystalDecisions.CrystalReports.Engine.ReportDocument()
@@ -56,13 +56,13 @@ Friend Class Rpt_TK_theolop
             If tkPhodiem.List1.SelectedIndex = 0 Then
                 strqrr = "select * from ketquatonghop "
             Else
-                strqrr = "select * from ketquatonghop where mamon=" & makq
+                strqrr = "select * from ketquatonghop where mamon=" & mamon
             End If
         Else
             If tkPhodiem.List1.SelectedIndex = 0 Then
                 strqrr = "select * from ketquatonghop where madv = ?"
             Else
-                strqrr = "select * from ketquatonghop where madv = ? and mamon=" & makq
+                strqrr = "select * from ketquatonghop where madv = ? and mamon=" & mamon
             End If
             ' Both queries in this branch hold exactly one ? placeholder, so one parameter serves
             ' either.
@@ -79,8 +79,8 @@ Friend Class Rpt_TK_theolop
             MsgBox("Không có dữ liệu thống kê", MsgBoxStyle.Information, "Info")
         Else
             rptdocument.SetDataSource(rs)
-            rptdocument.SetParameterValue(0, selit)
-            rptdocument.SetParameterValue(1, tenit)
+            rptdocument.SetParameterValue(0, tenmon)
+            rptdocument.SetParameterValue(1, tendv)
             Me.CrystalReportViewer1.ReportSource = rptdocument
         End If
         Cursor.Current = Cursors.Default

@@ -23,21 +23,18 @@ Friend Class Rpt_TK_tonghop
     End Sub
 
     Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
-        Dim SQL As String = "'"
+        Dim SQL As String = ""
         ' Val gives 0 for text that does not start with a number. Because mamon is an Integer,
         ' only digits reach the SQL.
         Dim mamon As Integer = Val(tkPhodiem.List2.Text)
-        Dim PB As String
-        Dim PB1 As String = Trim(tkPhodiem.List1.Text)
-        PB = Trim(tkPhodiem.List4.Text)
-        Dim PB2 As String = Trim(tkPhodiem.List3.Text)
+        Dim madv As String = Trim(tkPhodiem.List4.Text)
 
         Dim Rs As Recordset = New Recordset, Report As ReportDocument
         Report = New ReportDocument
         Report.Load(My.Application.Info.DirectoryPath & "\reports\tkTonghop.rpt")
         Dim Cmd As Command = New Command
-        ' The literal text "NULL" in List4 means no department filter.
-        If PB = "NULL" Then
+        ' The literal text "NULL" in List4 means no unit filter.
+        If madv = "NULL" Then
             ' Index 0 of List1 means every subject, so mamon is not used.
             If tkPhodiem.List1.SelectedIndex = 0 Then
                 SQL = "select * from thongkediem "
@@ -50,9 +47,9 @@ Friend Class Rpt_TK_tonghop
             Else
                 SQL = "select * from thongkediem where madv = ? and mamon=" & mamon
             End If
-            ' The size is kept at least 1, so an empty department name still gives a valid
+            ' The size is kept at least 1, so an empty unit code still gives a valid
             ' parameter length. The value is bound as a parameter rather than joined into the SQL.
-            Cmd.Parameters.Append(Cmd.CreateParameter("madv", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(Len(PB), 1), PB))
+            Cmd.Parameters.Append(Cmd.CreateParameter("madv", DataTypeEnum.adVarWChar, ParameterDirectionEnum.adParamInput, Math.Max(Len(madv), 1), madv))
         End If
 
         Cmd.ActiveConnection = cn
