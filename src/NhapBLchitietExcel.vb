@@ -81,14 +81,14 @@ Public Class NhapBLchitietExcel
         xlWorkBook = xlApp.Workbooks.Add(fname)
         xlWorkSheet = xlWorkBook.Worksheets(1)
         fieldind = 2
-        Dim maxCot As Integer = 2
-        sbd = Trim(xlWorkSheet.Cells(fieldind, maxCot).Value)
+        Dim cot As Integer = 2
+        sbd = Trim(xlWorkSheet.Cells(fieldind, cot).Value)
         fieldind = 3
-        made = Trim(xlWorkSheet.Cells(fieldind, maxCot).Value)
+        made = Trim(xlWorkSheet.Cells(fieldind, cot).Value)
         fieldind = 4
         Dim socauPhieu As Integer
         ' Val gives 0 for a blank or non-numeric count.
-        socauPhieu = Val((Trim(xlWorkSheet.Cells(fieldind, maxCot).Value)))
+        socauPhieu = Val(Trim(xlWorkSheet.Cells(fieldind, cot).Value))
         ' A blank candidate number, a question count of zero or a non-numeric exam code is treated
         ' as a bad layout, before any earlier import of the file is deleted.
         If ((sbd = "") Or (socauPhieu = 0) Or Not IsNumeric(made)) Then GoTo Format_Err
@@ -104,9 +104,9 @@ Public Class NhapBLchitietExcel
         sql = "select * from bailam where filename = '" & fnameSql & "'" 'file excel chi tiet bai lam, que tu ma file dang nhap ( truong hop nhap txt)
         rs.Open(sql, cn)
         If Not rs.EOF Then
-            mafile = CType(rs.Fields.Item("mafile").Value, Integer)
+            mafile = rs.Fields.Item("mafile").Value
             waitting.Hide()
-            answer = CStr(MsgBox("file Excel " & fname & " đã nhập rồi. Bạn muốn ghi đè?", MsgBoxStyle.OkCancel, "Duplicated"))
+            answer = MsgBox("file Excel " & fname & " đã nhập rồi. Bạn muốn ghi đè?", MsgBoxStyle.OkCancel, "Duplicated")
             waitting.Show()
             If (answer = MsgBoxResult.Ok) Then
                 ' Detail rows go before their bailam row, and both share the same mafile.
@@ -127,22 +127,22 @@ Public Class NhapBLchitietExcel
         ' this file was deleted.
         sql = "SELECT mafile FROM bailam WHERE filename = '" & fnameSql & "'" 'file excel chi tiet bai lam, que tu ma file dang nhap ( truong hop nhap txt)
         rs.Open(sql, cn)
-        If rs.EOF Then GoTo BailamError Else mafile = CType(rs.Fields.Item("mafile").Value, Integer)
+        If rs.EOF Then GoTo BailamError Else mafile = rs.Fields.Item("mafile").Value
         've phuongan
         Dim j As Integer
         fieldind = 6
-        maxCot = 2
+        cot = 2
         For j = 1 To socauPhieu
             ' Answer j is on row 6 + j, so 40 questions read rows 7 to 46 of column 2.
-            value = Trim(xlWorkSheet.Cells(fieldind + j, maxCot).Value)
+            value = Trim(xlWorkSheet.Cells(fieldind + j, cot).Value)
             sql = "INSERT INTO chitietbailam (sttcau, phuongan, mafile) values (" & CStr(j) & ", '" _
                 & UCase(Replace(value, "'", "''")) & "', " & CStr(mafile) & ")"
             cn.Execute(sql)
         Next j
-        If (rs.State = 1) Then rs.Close()
+        If (rs.State = ObjectStateEnum.adStateOpen) Then rs.Close()
         Load1FileExcel = True
         xlApp.Quit()
-duplicated:
+Duplicated:
     Exit Function
 Format_Err:
         MsgBox("Lỗi định dạng tập tin không đúng: " & fname, MsgBoxStyle.Critical, "Format Error")

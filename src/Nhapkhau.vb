@@ -12,15 +12,15 @@ Friend Class Nhapkhau
         Dim sSQL1 As String
         Dim source As String
         Dim target As String
-        Dim truong1 As String
-		Dim truong2 As String
-		Dim truong3 As String
-		Dim truong4 As String
-		Dim truong6 As String
-		Dim truong7 As String
-		Dim truong8 As String
-        Dim cnTemp As String
-        Dim cnTemp2 As String
+        Dim truongHolot As String
+		Dim truongTen As String
+		Dim truongMadv As String
+		Dim truongMasv As String
+		Dim truongLop As String
+		Dim truongNgaysinh As String
+		Dim truongNoisinh As String
+        Dim sqlInsert As String
+        Dim sqlValues As String
         Dim l_count As Integer
 
 		ckn.Provider = "Microsoft.Jet.OLEDB.4.0"
@@ -31,28 +31,28 @@ Friend Class Nhapkhau
 		ckn.Open()
 		ckn2.Open()
 		source = List1.Text
-		truong3 = List7.Text
-		truong4 = List6.Text
-		truong1 = List2.Text
-		truong2 = List3.Text
-		truong7 = List4.Text
-		truong8 = List5.Text
-		truong6 = List8.Text
+		truongMadv = List7.Text
+		truongMasv = List6.Text
+		truongHolot = List2.Text
+		truongTen = List3.Text
+		truongNgaysinh = List4.Text
+		truongNoisinh = List5.Text
+		truongLop = List8.Text
 		' Unit, ID, surname and given name are required, matching the fields marked * on the form.
-		If truong3 = "" Or truong4 = "" Or truong1 = "" Or truong2 = "" Then
+		If truongMadv = "" Or truongMasv = "" Or truongHolot = "" Or truongTen = "" Then
 			MsgBox("Phải chọn đủ các trường bắt buộc (*)")
 			ckn.Close()
 			ckn2.Close()
 		Else
-			sSQL = "select all " & truong3 & "," & truong4 & "," & truong1 & "," & truong2
-			If truong7 <> "" Then
-				sSQL = sSQL & "," & truong7
+			sSQL = "select all " & truongMadv & "," & truongMasv & "," & truongHolot & "," & truongTen
+			If truongNgaysinh <> "" Then
+				sSQL = sSQL & "," & truongNgaysinh
 			End If
-			If truong8 <> "" Then
-				sSQL = sSQL & "," & truong8
+			If truongNoisinh <> "" Then
+				sSQL = sSQL & "," & truongNoisinh
 			End If
-			If truong6 <> "" Then
-				sSQL = sSQL & "," & truong6
+			If truongLop <> "" Then
+				sSQL = sSQL & "," & truongLop
 			End If
 			sSQL = sSQL & " from [" & source & "]"
 			rds.Open(sSQL, ckn2)
@@ -65,38 +65,32 @@ Friend Class Nhapkhau
                     ' Only rows whose required, class (when chosen) and birthplace columns are all ADO type 202
                     ' (adVarWChar, a text column) are imported; any other row is skipped without a
                     ' message.
-                    If rds.Fields(truong3).Type = 202 And rds.Fields(truong4).Type = 202 And rds.Fields(truong1).Type = 202 And rds.Fields(truong2).Type = 202 And (truong6 = "" OrElse rds.Fields(truong6).Type = 202) Then
-                        cnTemp = "insert into thisinh (madv,masv, holot,ten, lop"
+                    If rds.Fields(truongMadv).Type = 202 And rds.Fields(truongMasv).Type = 202 And rds.Fields(truongHolot).Type = 202 And rds.Fields(truongTen).Type = 202 And (truongLop = "" OrElse rds.Fields(truongLop).Type = 202) Then
+                        sqlInsert = "insert into thisinh (madv,masv, holot,ten, lop"
                         ' Each value is cut to its column width (unit 2, ID 8, surname 50, given
                         ' name 10, class 5) and single quotes are doubled so the text stays inside
                         ' its literal, e.g. O'Hara becomes O''Hara.
-                        cnTemp2 = " values ('" & Replace(Strings.Left(rds.Fields(truong3).Value, 2), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong4).Value, 8), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong1).Value, 50), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truong2).Value, 10), "'", "''") & "', '" & If(truong6 = "", "", Replace(Strings.Left(rds.Fields(truong6).Value, 5), "'", "''")) & "'"
-                        If truong7 <> "" Then
-                            Dim vType As Integer
-                            vType = VarType(rds.Fields(truong7).Value)
-                            If vType = vbString Then
-                                Dim vTemp As Boolean
-                                vTemp = IsDate(rds.Fields(truong7).Value)
-                                If vTemp = True Then
-                                    cnTemp = cnTemp & ", ngaysinh"
+                        sqlValues = " values ('" & Replace(Strings.Left(rds.Fields(truongMadv).Value, 2), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truongMasv).Value, 8), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truongHolot).Value, 50), "'", "''") & "','" & Replace(Strings.Left(rds.Fields(truongTen).Value, 10), "'", "''") & "', '" & If(truongLop = "", "", Replace(Strings.Left(rds.Fields(truongLop).Value, 5), "'", "''")) & "'"
+                        If truongNgaysinh <> "" Then
+                            If VarType(rds.Fields(truongNgaysinh).Value) = vbString Then
+                                If IsDate(rds.Fields(truongNgaysinh).Value) Then
+                                    sqlInsert = sqlInsert & ", ngaysinh"
                                     ' The birth date is written only when the source value is a
                                     ' string that IsDate accepts, re-formatted as dd/mm/yyyy text,
                                     ' e.g. "2001-03-05" becomes "05/03/2001".
-                                    cnTemp2 = cnTemp2 & ",'" & VB6.Format(CDate(rds.Fields(truong7).Value), "dd/mm/yyyy") & "'"
+                                    sqlValues = sqlValues & ",'" & VB6.Format(CDate(rds.Fields(truongNgaysinh).Value), "dd/mm/yyyy") & "'"
                                 End If
                             End If
                         End If
-                        If truong8 <> "" Then
-                            Dim vType As Integer
-                            vType = VarType(rds.Fields(truong8).Value)
-                            If vType = vbString Then
-                                cnTemp = cnTemp & ", noisinh"
-                                cnTemp2 = cnTemp2 & ",'" & Replace(Strings.Left(rds.Fields(truong8).Value, 50), "'", "''") & "'"
+                        If truongNoisinh <> "" Then
+                            If VarType(rds.Fields(truongNoisinh).Value) = vbString Then
+                                sqlInsert = sqlInsert & ", noisinh"
+                                sqlValues = sqlValues & ",'" & Replace(Strings.Left(rds.Fields(truongNoisinh).Value, 50), "'", "''") & "'"
                             End If
                         End If
-                        sSQL = cnTemp & ") " & cnTemp2 & ")"
+                        sSQL = sqlInsert & ") " & sqlValues & ")"
                         ' The ID is looked up cut to 8 characters, as it is inserted.
-                        sSQL1 = "SELECT MASV FROM THISINH WHERE MASV='" & Replace(Strings.Left(rds.Fields(truong4).Value, 8), "'", "''") & "'"
+                        sSQL1 = "SELECT MASV FROM THISINH WHERE MASV='" & Replace(Strings.Left(rds.Fields(truongMasv).Value, 8), "'", "''") & "'"
                         rda.Open(sSQL1, ckn)
                         ' Insert only when the ID is not already in thisinh, so repeating an
                         ' import adds nothing twice; l_count counts inserted rows only.

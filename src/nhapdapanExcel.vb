@@ -69,10 +69,10 @@ Friend Class nhapdapanExcel
     End Sub
     Private Function Load1FileExcel_NotUsed(ByVal fname As String) As Boolean
         Dim rs As New Recordset
-        Dim filearisu As Excel.Workbook
+        Dim oBook As Excel.Workbook
         Dim oSheet As Excel.Worksheet
         Dim r, c As Integer
-        Dim lr As Integer
+        Dim socau As Integer
         Dim made As Integer
         Dim maketxt, phuongan, slsql As String
 
@@ -80,17 +80,17 @@ Friend Class nhapdapanExcel
 
         Dim aExcel As Excel.Application
         aExcel = CreateObject("Excel.Application")
-        filearisu = aExcel.Workbooks.Add(fname)
-        oSheet = filearisu.Worksheets(1)
+        oBook = aExcel.Workbooks.Add(fname)
+        oSheet = oBook.Worksheets(1)
 
         r = 3 'hang xac dinh du lieu thong tin
         c = 2 'cot xac dinh du lieu thong tin
         maketxt = Trim(oSheet.Cells(r, c).Value)
         r = 4
-        lr = Trim(oSheet.Cells(r, c).Value)
-        If maketxt = "" Or lr = 0 Then
+        socau = Trim(oSheet.Cells(r, c).Value)
+        If maketxt = "" Or socau = 0 Then
             GoTo errlabel
-        ElseIf lr < 0 Or lr > 120 Then 'kiem tra so cau hoi
+        ElseIf socau < 0 Or socau > 120 Then 'kiem tra so cau hoi
             Load1FileExcel_NotUsed = False
             MsgBox("Số câu đáp án từ 1..100", MsgBoxStyle.Exclamation, "Input error")
 
@@ -118,26 +118,26 @@ Friend Class nhapdapanExcel
             End If
             rs.Close()
             'Neu da nhap dap an thay the
-            slsql = "INSERT INTO thongtindapan(filename, made, socaucuaphieu, trangthai, fileoutput)  Values ('" & Replace(fname, "'", "''") & "', " & maketxt & ", " & lr & ", 1, '" & Replace(fname, "'", "''") & "')"
+            slsql = "INSERT INTO thongtindapan(filename, made, socaucuaphieu, trangthai, fileoutput)  Values ('" & Replace(fname, "'", "''") & "', " & maketxt & ", " & socau & ", 1, '" & Replace(fname, "'", "''") & "')"
             cn.Execute(slsql)
             'them vao tu cau 1 toi cau n
-            Dim i, soluong As Integer
+            Dim i, sodiem As Integer
             i = 1
             r = 6
             c = 2
-            For i = 1 To lr
+            For i = 1 To socau
                 phuongan = Trim(oSheet.Cells(r + i, c).Value)
-                soluong = oSheet.Cells(r + i, c + 1).Value
-                If phuongan = "" Or soluong = 0 Then
+                sodiem = oSheet.Cells(r + i, c + 1).Value
+                If phuongan = "" Or sodiem = 0 Then
                     cn.Execute("Delete from chitietdapan where filename ='" & Replace(fname, "'", "''") & "'")
                     cn.Execute("Delete from thongtindapan where filename ='" & Replace(fname, "'", "''") & "'")
                     MsgBox(" Lỗi khi đọc phương án của câu " & i)
                     GoTo dellabel
                 End If
-                slsql = "INSERT INTO chitietdapan (sttcau, phuongan, sodiem, filename) values(" & i & ", '" & Replace(UCase(phuongan), "'", "''") & "', " & soluong & ",'" & Replace(fname, "'", "''") & "')"
+                slsql = "INSERT INTO chitietdapan (sttcau, phuongan, sodiem, filename) values(" & i & ", '" & Replace(UCase(phuongan), "'", "''") & "', " & sodiem & ",'" & Replace(fname, "'", "''") & "')"
                 cn.Execute(slsql)
             Next
-            If rs.State = 1 Then
+            If rs.State = ObjectStateEnum.adStateOpen Then
                 rs.Close()
             End If
             Load1FileExcel_NotUsed = True

@@ -21,11 +21,11 @@ Friend Class nhapdstuExcel
 
     Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
         Dim filename As String
-        Dim mang As String
+        Dim madv As String
         filename = Trim(Text1.Text)
         ' The unit code for the inserted rows comes from the hidden List2, which follows the unit
         ' picked in List1.
-        mang = Trim(List2.Text)
+        madv = Trim(List2.Text)
         Current = System.Windows.Forms.Cursors.WaitCursor
         Dim masv, holot, ten, ngaysinh, noisinh, lop As String
         Dim rs As New ADODB.Recordset
@@ -38,7 +38,6 @@ Friend Class nhapdstuExcel
             ' Khai báo xlsBook là  đối tượng tập tin (workbok) Excel .
             Dim xlsSheet As Microsoft.Office.Interop.Excel.Worksheet
             ' Khai báo xlsSheet là  đối tượng bảng tính (worksheet) Excel .
-            Dim count As Integer
 
             xlsApp = CreateObject("Excel.Application")
             ' Workbooks.Add opens a new workbook based on the file, so the "Not Imported" sheet
@@ -49,13 +48,11 @@ Friend Class nhapdstuExcel
             ' original student sheet.
             xlsSheet = xlsBook.Worksheets(1)
             Dim xlsSheetnotimport As Microsoft.Office.Interop.Excel.Worksheet
-            count = xlsBook.Worksheets.Count
             xlsBook.Worksheets.Add().Name = "Not Imported"
             xlsSheetnotimport = xlsBook.Worksheets("Not Imported")
             '**************TIEU DE
             Dim row As Integer = 8
             Dim col As Integer = 2
-            Dim checkdate As Boolean
             ' In du lieu ra cac o
             Dim i As Integer = 1
             Dim j As Integer = 1
@@ -86,15 +83,14 @@ Friend Class nhapdstuExcel
                 holot = Trim(xlsSheet.Cells(row, col + 1).Value)
                 ten = Trim(xlsSheet.Cells(row, col + 2).Value)
                 ngaysinh = Trim(xlsSheet.Cells(row, col + 3).Value)
-                Dim format As DateTime
+                Dim dt As DateTime
                 ' A date such as "05/3/2001" fails the first format, passes the second and is
                 ' stored as "05/03/2001". A date that fails both formats is stored as an empty
                 ' string.
-                If Not DateTime.TryParseExact(ngaysinh, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, format) Then   'neu dat trong excel theo dang ngay/thang/nam chuoi
-                    If Not DateTime.TryParseExact(ngaysinh, "dd/M/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, format) Then    'neu dat trong excel theo dang ngay/thang/nam so 
+                If Not DateTime.TryParseExact(ngaysinh, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, dt) Then   'neu dat trong excel theo dang ngay/thang/nam chuoi
+                    If Not DateTime.TryParseExact(ngaysinh, "dd/M/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, dt) Then    'neu dat trong excel theo dang ngay/thang/nam so 
                         ngaysinh = ""
-                        checkdate = True
-                    Else : ngaysinh = format.ToString("dd/MM/yyyy")
+                    Else : ngaysinh = dt.ToString("dd/MM/yyyy")
                     End If
 
                 End If
@@ -114,7 +110,7 @@ Friend Class nhapdstuExcel
                 If rs.EOF Then
                     Dim strsqlinsert As String
                     strsqlinsert = "insert into thisinh(masv,sbd, holot,ten,ngaysinh, noisinh, lop,madv) " _
-                                    & "values('" & QuoteSql(masv) & "','" & QuoteSql(Microsoft.VisualBasic.Right(masv, 6)) & "','" & QuoteSql(holot) & "','" & QuoteSql(ten) & "','" & QuoteSql(ngaysinh) & "','" & QuoteSql(noisinh) & "','" & QuoteSql(lop) & "','" & QuoteSql(mang) & "')"
+                                    & "values('" & QuoteSql(masv) & "','" & QuoteSql(Microsoft.VisualBasic.Right(masv, 6)) & "','" & QuoteSql(holot) & "','" & QuoteSql(ten) & "','" & QuoteSql(ngaysinh) & "','" & QuoteSql(noisinh) & "','" & QuoteSql(lop) & "','" & QuoteSql(madv) & "')"
                     cn.Execute(strsqlinsert)
                     sosinhvien = sosinhvien + 1
                 Else
@@ -157,7 +153,7 @@ L1:
     Private Sub Command4_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command4.Click
         Me.Close()
     End Sub
-    Private Sub laytenmon()
+    Private Sub laytendv()
         Dim rs As New ADODB.Recordset
         List1.Items.Clear()
         List2.Items.Clear()
@@ -189,6 +185,6 @@ L1:
     End Sub
 
     Private Sub nhapdstuExcel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        laytenmon()
+        laytendv()
     End Sub
 End Class
