@@ -59,7 +59,7 @@ Partial Public Class AutomarkAnalyzer
 		If FSO.FolderExists(strFolder) Then
 			Text3.Text = strFolder
 		Else
-			FSO.CreateFolder((strFolder))
+			FSO.CreateFolder(strFolder)
 			Text3.Text = strFolder
 		End If
 		
@@ -157,9 +157,9 @@ Partial Public Class AutomarkAnalyzer
 		' A drive root such as C:\ ends in a backslash, which would escape the closing quote below.
 		If strPathAutomark.EndsWith("\") Then strPathAutomark &= "\"
 		If CheckBox3.CheckState = System.Windows.Forms.CheckState.Checked Then
-			bolOverwrite = "True"
+			bolOverwrite = True
 		Else
-			bolOverwrite = "False"
+			bolOverwrite = False
 		End If
 		strTencode = ComboBox1.Text
 		' Val returns 0 for empty or non-numeric text.
@@ -243,21 +243,21 @@ notAllowed:
 
     Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
-        Dim Built_Rs As New ADODB.Recordset
+        Dim rsForm As New ADODB.Recordset
         Dim strQuery As String
         Dim BadConfig As Boolean
 
         ' Doubling single quotes keeps a form code containing ' inside the SQL literal.
         strQuery = "Select diengiai, threshold_RGB_white, blackRatio from formAutomark where formcode='" & Replace(ComboBox1.Text, "'", "''") & "'"
 
-        Built_Rs.Open(strQuery, cn)
+        rsForm.Open(strQuery, cn)
         BadConfig = False
 
         ' Check for config error:
-        If Not Built_Rs.EOF Then
+        If Not rsForm.EOF Then
 
-            If Not IsDBNull(Built_Rs("diengiai").Value) Then
-                Label6.Text = CStr(Built_Rs("diengiai").Value)
+            If Not IsDBNull(rsForm("diengiai").Value) Then
+                Label6.Text = CStr(rsForm("diengiai").Value)
             Else
                 Label6.Text = ""
             End If
@@ -265,20 +265,20 @@ notAllowed:
             'Threshold used to apply to photo or image and then base on these values to select
             'Default is 170 corresponsing to the value in Slider1
 
-            If Not IsDBNull(Built_Rs("threshold_RGB_white").Value) Then
-                Text5.Text = CStr(Built_Rs("threshold_RGB_white").Value)
+            If Not IsDBNull(rsForm("threshold_RGB_white").Value) Then
+                Text5.Text = CStr(rsForm("threshold_RGB_white").Value)
                 ' Setting the slider fires Slider1_ValueChanged, which rewrites Text5. A stored
                 ' 250 therefore ends as 220 and a stored 100 as 140, unless the slider already sat
                 ' there and no event fires.
-                Slider1.Value = Math.Max(Math.Min(Built_Rs("threshold_RGB_white").Value, Slider1.Maximum), Slider1.Minimum)
+                Slider1.Value = Math.Max(Math.Min(rsForm("threshold_RGB_white").Value, Slider1.Maximum), Slider1.Minimum)
             Else
                 BadConfig = True
             End If
 
-            If Not IsDBNull(Built_Rs("blackRatio").Value) Then
+            If Not IsDBNull(rsForm("blackRatio").Value) Then
                 ' blackRatio is stored as a fraction. Example: 0.75 becomes 75; a value outside
                 ' Slider2's 60..100 range is brought to its nearer end, so 0.5 ends as 60.
-                Dim thresValue As Integer = Val(Built_Rs("blackRatio").Value) * 100
+                Dim thresValue As Integer = Val(rsForm("blackRatio").Value) * 100
                 Text6.Text = CStr(thresValue)
                 Slider2.Value = Math.Max(Math.Min(thresValue, Slider2.Maximum), Slider2.Minimum)
             Else
@@ -295,7 +295,7 @@ notAllowed:
             MsgBox("Các thông số của form sai", MsgBoxStyle.Exclamation, "Warning")
         End If
 
-        Built_Rs.Close()
+        rsForm.Close()
 
     End Sub
 
