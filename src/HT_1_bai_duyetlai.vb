@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports System.Data.SqlClient
 Friend Class HT_1_bai_duyetlai
     Inherits System.Windows.Forms.Form
     Private Const sSize As Double = 0.2 '20%
@@ -24,9 +23,6 @@ Friend Class HT_1_bai_duyetlai
         pb1.SizeMode = PictureBoxSizeMode.Zoom
     End Sub
     Public Sub show_answer(ByVal sbd As String, ByVal made As Int16, ByVal fn As String, ByVal fileOut As String)
-        Dim VisibleFlag As Boolean = False
-        Dim sqlstr As String
-        Dim cnt As Int16
         Dim sqlchitiet, sqlCauran As String
         Dim rss As New ADODB.Recordset
         Dim rs As New ADODB.Recordset
@@ -74,25 +70,23 @@ Friend Class HT_1_bai_duyetlai
 
         ' The fileOut image is preferred. fn is used only when fileOut does not exist.
         If checkFile(fileOut) Then
-            If checkFile(fileOut) Then
-                Dim fsize As String
-                ' Takes the dot plus at most the next three characters, so "scan.jpg" gives ".JPG".
-                ' A name with no dot gives "", and ".jpeg" gives ".JPE", which goes to the shell
-                ' branch.
-                fsize = Strings.Left(IO.Path.GetExtension(fileOut), 4).ToUpper()
-                If fsize = ".JPG" Then
-                    pb1.ImageLocation = fileOut
-                Else
-                    ' A non-JPG sheet opens in an external program and pb1 gets no image, so
-                    ' LoadCompleted never enables Button1 and Button2.
-                    Call mShellExecute.ShellEx(fileOut, mShellExecute.EShellShowConstants.SW_NORMAL, "", "", "open", Me.Handle.ToInt32)
-                End If
+            Dim ext As String
+            ' Takes the dot plus at most the next three characters, so "scan.jpg" gives ".JPG".
+            ' A name with no dot gives "", and ".jpeg" gives ".JPE", which goes to the shell
+            ' branch.
+            ext = Strings.Left(IO.Path.GetExtension(fileOut), 4).ToUpper()
+            If ext = ".JPG" Then
+                pb1.ImageLocation = fileOut
+            Else
+                ' A non-JPG sheet opens in an external program and pb1 gets no image, so
+                ' LoadCompleted never enables Button1 and Button2.
+                Call mShellExecute.ShellEx(fileOut, mShellExecute.EShellShowConstants.SW_NORMAL, "", "", "open", Me.Handle.ToInt32)
             End If
         Else
             If checkFile(fn) Then
-                Dim fsize As String
-                fsize = Strings.Left(IO.Path.GetExtension(fn), 4).ToUpper()
-                If fsize = ".JPG" Then
+                Dim ext As String
+                ext = Strings.Left(IO.Path.GetExtension(fn), 4).ToUpper()
+                If ext = ".JPG" Then
                     pb1.ImageLocation = fn
                 Else
                     Call mShellExecute.ShellEx(fn, mShellExecute.EShellShowConstants.SW_NORMAL, "", "", "open", Me.Handle.ToInt32)
@@ -187,7 +181,7 @@ Friend Class HT_1_bai_duyetlai
 
     Private Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
         Dim validAnswer As String = "ABCD"
-        Dim str, phuongan, stringlenh As String
+        Dim phuongan, stringlenh As String
         ' currContent is captured in CellEnter before editing starts, so it still holds the
         ' previous answer for the log and the rollback.
         Dim oldContent As String = currContent

@@ -24,7 +24,7 @@ Friend Class HT_CacBaiduyetlai
 		
 		System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         i = 0
-		If Check1.CheckState = 1 Then
+		If Check1.CheckState = CheckState.Checked Then
 			sSQL = "SELECT filename, sbd, made, socautrong, sotlnhieu, lydo, trangthai, fileoutput FROM [baicanduyetlai] order by lydo, socautrong, sotlnhieu "
 		Else
 			' Unchecked shows only sheets still pending (status 1). Rows marked 0 or 2 disappear
@@ -146,11 +146,11 @@ Friend Class HT_CacBaiduyetlai
 	End Sub
 	
     Private Sub DataGridView1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
-        Dim c, g, m, temp, f, tenfile As String
+        Dim col, made, sbd, temp, fileout, tenfile As String
         Dim t As Integer
         Dim tr As String
-        c = DataGridView1.CurrentCell.ColumnIndex
-        If c = 6 Then
+        col = DataGridView1.CurrentCell.ColumnIndex
+        If col = 6 Then
             tr = DataGridView1.CurrentCell.Value
             ' Status cycles by its first digit: 0 → 1 → 2 → 0. For example, "2- OK " gives (2 + 1)
             ' Mod 3 = 0, so it becomes "0-Chấm lại". Only the leading digit is read back, so the
@@ -170,11 +170,11 @@ Friend Class HT_CacBaiduyetlai
             Command2.Enabled = True
         Else
             tenfile = DataGridView1.CurrentRow.Cells(0).Value
-            f = DataGridView1.CurrentRow.Cells(7).Value
-            m = DataGridView1.CurrentRow.Cells(1).Value & ""
-            g = DataGridView1.CurrentRow.Cells(2).Value & ""
+            fileout = DataGridView1.CurrentRow.Cells(7).Value
+            sbd = DataGridView1.CurrentRow.Cells(1).Value & ""
+            made = DataGridView1.CurrentRow.Cells(2).Value & ""
             ' The made column must convert to Short, or CShort throws.
-            HT_1_bai_duyetlai.show_answer(m, CShort(g), tenfile, f)
+            HT_1_bai_duyetlai.show_answer(sbd, CShort(made), tenfile, fileout)
             HT_1_bai_duyetlai.rowcur = DataGridView1.CurrentRow.Index
         End If
     End Sub

@@ -4,7 +4,7 @@ Module mShellExecute
 	' How the opened program's window is shown (the shell's SW_ values).
 	Public Enum EShellShowConstants
 		SW_NORMAL = 1
-		sSW_SHOWDEFAULT = 10
+		SW_SHOWDEFAULT = 10
 	End Enum
 
 	' Opens sFile with the desktop's program for it (sOperation is the shell verb, "open").

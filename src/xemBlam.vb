@@ -5,12 +5,10 @@ Friend Class xemBlam
 	Private Sub batnuttuongung()
 		Dim st As String
 		Dim st2 As String
-		Dim st3 As String
 		Dim s As String
 		CommandButton1.Enabled = True
 		st = List1.Text
 		st2 = List2.Text
-		st3 = List3.Text
 		' The view button depends on the output file (List2). Editing and re-grading depend on the
 		' input sheet (List1) existing as a JPG.
 		Command1.Enabled = DiskUtil_Module.checkFile(st2)
@@ -28,7 +26,6 @@ Friend Class xemBlam
 	End Sub
 
 	Private Sub laybaivoiSBD_MADE()
-		Dim s As String
 		Dim sSQL As String
 		Dim rs As New ADODB.Recordset
 		TextBox1.Text = ""
@@ -44,11 +41,10 @@ Friend Class xemBlam
 		sSQL = "select filename, fileoutput, mafile from bailam where sbd = '" & Replace(SBD, "'", "''") & "' and made= " & MADE
 		rs.Open(sSQL, cn)
 		While Not rs.EOF
-			List1.Items.Add((rs("filename").Value))
-			List3.Items.Add((rs("mafile").Value))
+			List1.Items.Add(rs("filename").Value)
+			List3.Items.Add(rs("mafile").Value)
 			If Not DBNull.Value.Equals(rs("fileOutput").Value) Then
-				s = rs("fileOutput").Value
-				List2.Items.Add(s)
+				List2.Items.Add(rs("fileOutput").Value)
 			Else
 				' An empty entry keeps List2 aligned with List1 and List3. All three lists are
 				' indexed together by List1.SelectedIndex.
@@ -166,7 +162,7 @@ Friend Class xemBlam
                 pb1.ImageLocation = List2.Text
             Else
                 ' Files that are not JPG are opened with their associated program.
-                ShellEx(List2.Text, EShellShowConstants.sSW_SHOWDEFAULT, "", "", "open", Handle.ToInt32)
+                ShellEx(List2.Text, EShellShowConstants.SW_SHOWDEFAULT, "", "", "open", Handle.ToInt32)
             End If
         End If
     End Sub
@@ -179,7 +175,7 @@ Friend Class xemBlam
         If s = ".JPG" Then
             OpenPaint(st)
         Else
-            ShellEx(st, EShellShowConstants.sSW_SHOWDEFAULT, "", "", "open", Handle.ToInt32)
+            ShellEx(st, EShellShowConstants.SW_SHOWDEFAULT, "", "", "open", Handle.ToInt32)
         End If
     End Sub
 
@@ -212,12 +208,9 @@ Friend Class xemBlam
 		Dim rs As New ADODB.Recordset
         Dim s, st As String
 		Dim file_name As String
-		Dim loop_end As Boolean = False
 		Cursor.Current = Cursors.WaitCursor
 		TextBox1.Text = ""
 		Text2.Text = ""
-		Dim dapAnDungCuaThiSinh As Integer
-		dapAnDungCuaThiSinh = 0
 		file_name = Trim(List1.Text)
 		'kiem tra xem da co dap an hay chua
 		st = "SELECT * FROM bailamkhongdapan where filename = '" & Replace(file_name, "'", "''") & "'"
@@ -242,7 +235,7 @@ Friend Class xemBlam
                 If Not DBNull.Value.Equals(rsKetQuaTongHop("socau").Value) Then
 					Text2.Text = Text2.Text & "/" & rsKetQuaTongHop("socau").Value
                 Else
-                    Text2.Text = Text2.Text & "/" & CStr(0)
+                    Text2.Text = Text2.Text & "/0"
                 End If
 
                 If Not DBNull.Value.Equals(rsKetQuaTongHop("diem").Value) Then
@@ -274,14 +267,14 @@ Friend Class xemBlam
 			' The key column is hidden unless the checkbox is ticked.
 			DataGridView1.Columns(2).Visible = CheckBox1.CheckState = CheckState.Checked
             Dim row As DataGridViewRow
-            Dim tlich As String
+            Dim traloi As String
             Dim dapan As String
             For Each row In DataGridView1.Rows
-                tlich = Trim(row.Cells(1).Value.ToString)
+                traloi = Trim(row.Cells(1).Value.ToString)
                 dapan = Trim(row.Cells(2).Value.ToString)
                 ' Rows where the candidate's answer equals the key, after trimming, are shown in
                 ' red.
-                If tlich = dapan Then
+                If traloi = dapan Then
 					row.DefaultCellStyle.ForeColor = Color.Red
 				End If
 			Next
