@@ -45,12 +45,11 @@ Partial Public Class PrnDetailExcel
             wsheet.Cells(iRow, 5).Value = "TL đúng"
             wsheet.Cells(iRow, 6).Value = "T.Số câu"
             wsheet.Cells(iRow, 7).Value = "Trả lời trong phiếu"
-            Dim kk, ir1, ic1 As Integer
-            kk = 0
+            Dim stt, ir1, ic1 As Integer
+            stt = 0
             ic1 = 1
             ir1 = iRow
-            Dim daT As DataTable = New DataTable
-            daT = dsL.Tables("tonghoptraloi")
+            Dim daT As DataTable = dsL.Tables("tonghoptraloi")
             Dim myDataRow As DataRow
             Dim myDataColumn As DataColumn
 
@@ -59,9 +58,9 @@ Partial Public Class PrnDetailExcel
             ' traloi) to match the headers.
             For Each myDataRow In daT.Rows
                 ir1 = ir1 + 1
-                kk = kk + 1
+                stt = stt + 1
                 ic1 = 1
-                wsheet.Cells(ir1, ic1) = kk
+                wsheet.Cells(ir1, ic1) = stt
                 For Each myDataColumn In daT.Columns
                     ic1 = ic1 + 1
                     wsheet.Cells(ir1, ic1) = myDataRow(myDataColumn.ColumnName)
@@ -88,7 +87,7 @@ Partial Public Class PrnDetailExcel
         Me.Close()
     End Sub
 
-    Private Sub prnExcel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub PrnDetailExcel_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim rsmon As ADODB.Recordset
         rsmon = New ADODB.Recordset
         List1.Items.Clear()
@@ -126,7 +125,7 @@ Partial Public Class PrnDetailExcel
         fpath = path & "\lib"
         ' For an app folder D this gives: -cp "D\lib\*" automark.PrnDetailExcel plus the code; the
         ' quotes keep a path with spaces as one argument.
-        arg = " -cp " & ChrW(34) & fpath & ChrW(92) & "*" & ChrW(34) & ChrW(32) & "automark.PrnDetailExcel " & mamon
+        arg = " -cp """ & fpath & "\*"" automark.PrnDetailExcel " & mamon
         Main.formDisable()
         Me.Hide()
         Dim ps As Process

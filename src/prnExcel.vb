@@ -47,7 +47,6 @@ Friend Class prnExcel
             stt = 0
             j = 1
             k = I
-            datatable = New DataTable()
             datatable = dts.Tables("ketquadiemthi")
             For Each dtr In datatable.Rows
                 k = k + 1
