@@ -29,7 +29,7 @@ Friend Class CapnhatTs
     End Function
 
     Private Sub showthisinh()
-        Dim sql, madv, stmp2, stmp1 As String
+        Dim sql, madv As String
         Dim i As Integer
         Dim rs As New ADODB.Recordset
         clearText()
@@ -80,8 +80,7 @@ Friend Class CapnhatTs
             grd.Col = 4
             grd.Text = ""
             ' Concatenating with "" turns a null birth date into an empty cell.
-            stmp1 = rs.Fields("ngaysinh").Value & ""
-            grd.Text = stmp1
+            grd.Text = rs.Fields("ngaysinh").Value & ""
             grd.Col = 5
             grd.Text = ""
             If Not DBNull.Value.Equals(rs.Fields("noisinh").Value) Then grd.Text = rs.Fields("noisinh").Value
@@ -143,21 +142,21 @@ Friend Class CapnhatTs
 
     Private Sub capnhat_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles capnhat.Click
         Dim rs As New ADODB.Recordset
-        Dim masv, holot, ten, ngaysinh, noisinh, ghichu, lop, madv, sql, ma, mh As String
+        Dim masv, holot, ten, ngaysinh, noisinh, lop, madv, sql, ma As String
         Dim id As Integer
         Dim nosql As String
         Dim nhap As Integer
         Dim newrecord, flag As Boolean
 
         madv = Trim(Combo2.Text)
-        mh = Trim(TextBox1.Text)
+        masv = Trim(TextBox1.Text)
         holot = Trim(TextBox2.Text)
         ten = Trim(Text1.Text)
         ngaysinh = Trim(TextBox3.Text)
         noisinh = Trim(TextBox4.Text)
         lop = Trim(Text2.Text)
         'Neu không đúng mã sinh viên (8 chữ số)
-        If Not isMasvFormat(mh, 8) Then
+        If Not isMasvFormat(masv, 8) Then
             MsgBox("Mã SV/HS không đúng ", MsgBoxStyle.Exclamation, "Input Error")
             Exit Sub
         End If
@@ -193,7 +192,7 @@ Friend Class CapnhatTs
         'tim trong bang thisinh xem co ton tai.. neu khong thi viet lenh insert. neu co roi thi viet lenh update
         sql = "select masv from thisinh where masv = ?"
         ' Whether this masv already exists decides between INSERT and UPDATE, in any unit.
-        rs = openCmd(sql, mh)
+        rs = openCmd(sql, masv)
         If rs.EOF Then
             newrecord = True
             'insert vao bang
@@ -209,7 +208,7 @@ Friend Class CapnhatTs
         If newrecord = True Then
             ' The values follow the insert's column list: masv, holot, ten, ngaysinh, noisinh,
             ' madv, lop.
-            openCmd(nosql, mh, holot, ten, ngaysinh, noisinh, madv, lop)
+            openCmd(nosql, masv, holot, ten, ngaysinh, noisinh, madv, lop)
             'them vao luoi du lieu
             grd.Row = grd.Rows - 1
             grd.Col = 0
@@ -220,7 +219,7 @@ Friend Class CapnhatTs
             grd.RowHeight(id) = grd.RowHeight(0)
             grd.Col = 0
             grd.Text = nhap
-            grd.TextMatrix(id, 1) = mh
+            grd.TextMatrix(id, 1) = masv
             grd.TextMatrix(id, 2) = holot
             grd.TextMatrix(id, 3) = ten
             grd.TextMatrix(id, 4) = ngaysinh
@@ -233,7 +232,7 @@ Friend Class CapnhatTs
             flag = False
             ' Linear search on column 1. If masv is not found, id ends at grd.Rows.
             Do While id < grd.Rows And flag = False
-                If Trim(grd.TextMatrix(id, 1)) <> mh Then
+                If Trim(grd.TextMatrix(id, 1)) <> masv Then
                     id = id + 1
                 Else
                     flag = True
@@ -247,8 +246,8 @@ Friend Class CapnhatTs
                 If ma = Windows.Forms.DialogResult.Yes Then
                     ' The order differs from the insert: masv comes last because it fills the
                     ' WHERE clause.
-                    openCmd(nosql, holot, ten, ngaysinh, noisinh, madv, lop, mh)
-                    grd.TextMatrix(id, 1) = mh
+                    openCmd(nosql, holot, ten, ngaysinh, noisinh, madv, lop, masv)
+                    grd.TextMatrix(id, 1) = masv
                     grd.TextMatrix(id, 2) = holot
                     grd.TextMatrix(id, 3) = ten
                     grd.TextMatrix(id, 4) = ngaysinh
@@ -319,7 +318,7 @@ Friend Class CapnhatTs
 
     Private Sub xoa_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles xoa.Click
         Dim rs As New ADODB.Recordset
-        Dim sql, ma, masv As String
+        Dim masv As String
         Dim i, j As Integer
         masv = Trim(grd.TextMatrix(grd.Row, 1))
 

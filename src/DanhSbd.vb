@@ -6,11 +6,11 @@ Partial Friend Class DanhSbd
 	
 	
 	Private Sub Command1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command1.Click
-		Dim track2 As String
+		Dim madvSau As String
         Dim danhsbd As Boolean
         Dim p As Integer
-        Dim track As String
-        Dim row As Short
+        Dim madv As String
+        Dim phong As Short
         Dim sqlStr As String
         Dim rs As New ADODB.Recordset
         Dim xettheoten As Boolean = (Check1.CheckState)
@@ -53,44 +53,44 @@ Partial Friend Class DanhSbd
         ' and lets RecordCount report the total at the end.
         rs.Open(sqlStr, cn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockBatchOptimistic)
         If theodonvi Then
-            track = ""
-            row = 0
+            madv = ""
+            phong = 0
             Do While Not rs.EOF
                 ' Each unit starts a new room; numbers go on from the previous unit's rooms.
                 p = 0
-                row = row + 1
-                If Not (rs("madv").Value Is System.DBNull.Value) Then track = rs("madv").Value Else track = ""
-                track2 = track
+                phong = phong + 1
+                If Not (rs("madv").Value Is System.DBNull.Value) Then madv = rs("madv").Value Else madv = ""
+                madvSau = madv
                 '-- Same department--
-                Do While Not rs.EOF And track = track2
+                Do While Not rs.EOF And madv = madvSau
                     p = p + 1
                     ' With 30 per room, the 31st candidate starts room 2 at position 1.
                     If p > perRoom Then
-                        row = row + 1
+                        phong = phong + 1
                         p = 1
                     End If
-                    ' The number is (row - 1) * perRoom + p, padded to six digits: with 30 per
+                    ' The number is (phong - 1) * perRoom + p, padded to six digits: with 30 per
                     ' room, the 5th candidate of room 2 gets "000035".
-                    If danhsbd Then rs("sbd").Value = Microsoft.VisualBasic.Right("000000" & Trim(Str((row - 1) * perRoom + p)), 6)
-                    rs("phong").Value = row
+                    If danhsbd Then rs("sbd").Value = Microsoft.VisualBasic.Right("000000" & Trim(Str((phong - 1) * perRoom + p)), 6)
+                    rs("phong").Value = phong
                     rs.UpdateBatch()
                     rs.MoveNext()
                     If Not rs.EOF Then
-                        If Not (rs("madv").Value Is System.DBNull.Value) Then track2 = rs("madv").Value Else track2 = ""
+                        If Not (rs("madv").Value Is System.DBNull.Value) Then madvSau = rs("madv").Value Else madvSau = ""
                     End If
                 Loop
             Loop
         Else
             p = 0
-            row = 1
+            phong = 1
             Do While Not rs.EOF
                 p = p + 1
                 If p > perRoom Then
-                    row = row + 1
+                    phong = phong + 1
                     p = 1
                 End If
-                If danhsbd Then rs("sbd").Value = Microsoft.VisualBasic.Right("000000" & Trim(Str((row - 1) * perRoom + p)), 6)
-                rs("phong").Value = row
+                If danhsbd Then rs("sbd").Value = Microsoft.VisualBasic.Right("000000" & Trim(Str((phong - 1) * perRoom + p)), 6)
+                rs("phong").Value = phong
                 rs.UpdateBatch()
                 rs.MoveNext()
             Loop

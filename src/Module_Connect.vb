@@ -47,7 +47,7 @@ Module Module_Connect
         ' Delete Data
         Dim dr As Integer
         dr = MsgBox("Xóa dữ liệu thi cũ?", MsgBoxStyle.OkCancel, "Confirm")
-        If dr = 1 Then
+        If dr = MsgBoxResult.Ok Then
             cn.Execute("delete from chitietbailam")
             cn.Execute("delete from bailam")
             cn.Execute("delete from chitietdapan")

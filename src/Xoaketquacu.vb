@@ -31,7 +31,7 @@ Friend Class Xoaketquacu
 	Private Sub List1_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs)
 		Dim KeyCode As Short = eventArgs.KeyCode
 		Dim Shift As Short = eventArgs.KeyData \ &H10000
-		If KeyCode = 13 Then
+		If KeyCode = System.Windows.Forms.Keys.Return Then
 			Command1.Focus()
 		End If
     End Sub

@@ -149,12 +149,12 @@ Friend Class xemkqtracnghiem
         List2.Items.Add("TC")
         ' Setting the index raises SelectedIndexChanged, which loads the grid. With no units,
         ' index 0 is "all units".
-        List1.SelectedIndex() = 0
+        List1.SelectedIndex = 0
 
     End Sub
 
     Private Sub List1_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles List1.SelectedIndexChanged
-        List2.SelectedIndex() = List1.SelectedIndex
+        List2.SelectedIndex = List1.SelectedIndex
         ' Picking a unit clears the candidate and exam filters, so the grid shows the whole unit.
         TextBox1.Text = ""
         TextBox2.Text = ""
@@ -164,7 +164,7 @@ Friend Class xemkqtracnghiem
 
     Private Sub TextBox1_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        If KeyAscii = 13 Then
+        If KeyAscii = System.Windows.Forms.Keys.Return Then
             Me.TextBox2.Focus()
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
@@ -176,7 +176,7 @@ Friend Class xemkqtracnghiem
 
     Private Sub TextBox2_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles TextBox2.KeyPress
         Dim KeyAscii As Short = Asc(eventArgs.KeyChar)
-        If KeyAscii = 13 Then
+        If KeyAscii = System.Windows.Forms.Keys.Return Then
             Me.CommanButton1.Focus()
         End If
         eventArgs.KeyChar = Chr(KeyAscii)
