@@ -32,7 +32,7 @@ Friend Class Saoluukq
 		Exit Sub
 myError:
 		Cursor.Current = Cursors.Default
-		If cn.State = 0 Then noiket()
+		If cn.State = ADODB.ObjectStateEnum.adStateClosed Then noiket()
 		MsgBox("Lỗi sao chép file", MsgBoxStyle.Critical, "Action fail")
 	End Sub
 
