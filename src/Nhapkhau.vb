@@ -62,10 +62,9 @@ Friend Class Nhapkhau
                 l_count = 0
                 System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
                 Do While Not rds.EOF
-                    ' Only rows whose required, class (when chosen) and birthplace columns are all ADO type 202
-                    ' (adVarWChar, a text column) are imported; any other row is skipped without a
-                    ' message.
-                    If rds.Fields(truongMadv).Type = 202 And rds.Fields(truongMasv).Type = 202 And rds.Fields(truongHolot).Type = 202 And rds.Fields(truongTen).Type = 202 And (truongLop = "" OrElse rds.Fields(truongLop).Type = 202) Then
+                    ' Only rows whose required and class (when chosen) columns are all text columns
+                    ' (adVarWChar) are imported; any other row is skipped without a message.
+                    If rds.Fields(truongMadv).Type = ADODB.DataTypeEnum.adVarWChar And rds.Fields(truongMasv).Type = ADODB.DataTypeEnum.adVarWChar And rds.Fields(truongHolot).Type = ADODB.DataTypeEnum.adVarWChar And rds.Fields(truongTen).Type = ADODB.DataTypeEnum.adVarWChar And (truongLop = "" OrElse rds.Fields(truongLop).Type = ADODB.DataTypeEnum.adVarWChar) Then
                         sqlInsert = "insert into thisinh (madv,masv, holot,ten, lop"
                         ' Each value is cut to its column width (unit 2, ID 8, surname 50, given
                         ' name 10, class 5) and single quotes are doubled so the text stays inside
